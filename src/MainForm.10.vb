@@ -11,7 +11,7 @@ Partial Friend Class MainForm
     End Function
 
 
-    Function P2Error(ByVal RName As String, ByVal WName As String) As Boolean
+    Function D1Error(ByVal RName As String, ByVal WName As String) As Boolean
 
         ' A nonzero value in the named cell marks an error on that worksheet.
         If Not (Val(ws.Range(RName).Text) = 0) Then
@@ -45,10 +45,10 @@ Partial Friend Class MainForm
         ' Both sheets are unprotected before any named range is written, because protected cells
         ' reject writes.
         ws = xlSteel.Worksheets("WS1")
-        ws.Unprotect(Password:="<sheet-password>")
+        ws.Unprotect(Password:="SHEET_PASSWORD")
 
         wslsn = xlSteel.Worksheets("SLS-N")
-        wslsn.Unprotect(Password:="<sheet-password>")
+        wslsn.Unprotect(Password:="SHEET_PASSWORD")
 
 
         ' EM is set before each check so that a type-mismatch error raised while writing that
@@ -170,8 +170,8 @@ Partial Friend Class MainForm
         End If
         ' Both sheets are protected again before the status is shown, on success and on validation
         ' failure alike.
-        ws.Protect(Password:="<sheet-password>")
-        wslsn.Protect(Password:="<sheet-password>")
+        ws.Protect(Password:="SHEET_PASSWORD")
+        wslsn.Protect(Password:="SHEET_PASSWORD")
         ' The tab is left and the button disabled only when every check passed; otherwise the user
         ' stays here to correct the entries.
         If EMOps Then

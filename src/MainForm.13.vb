@@ -13,7 +13,7 @@ Partial Friend Class MainForm
         Dim errMsg As String = Nothing
         Dim ErrAtAll As Boolean = False
         Dim WSpLocation As Short
-        Const xOFFICIAL As String = "<SHEET_PROTECTION_PASSWORD>"
+        Const xOFFICIAL As String = "SHEET_PASSWORD"
         ' From here on, any error jumps to DbError and skips every later write. Sheets already
         ' written keep their new values.
         On Error GoTo DbError

@@ -19,7 +19,7 @@ Partial Friend Class MainForm
 		On Error GoTo ExcelErrorHandler
 		
 		ws = xlSteel.Worksheets("WS1")
-		ws.Unprotect("X1ol0O{Abz2TdQ%72mD")
+		ws.Unprotect("SHEET_PASSWORD")
 		If cbD1a.Checked Then
 			ws.Range("IncludeCT").Value = "1"
 		Else
@@ -34,10 +34,10 @@ Partial Friend Class MainForm
 			ws.Range("Sidewalks").Value = "3"
 		End If
 		
-		ws.Protect("X1ol0O{Abz2TdQ%72mD")
+		ws.Protect("SHEET_PASSWORD")
 		
 		ws = xlSteel.Worksheets("ULS-P 3&4")
-		ws.Unprotect("X1ol0O{Abz2TdQ%72mD")
+		ws.Unprotect("SHEET_PASSWORD")
 		If cbD1a.Checked Then
 			ErrStr = "Compressive Resistance of Composite Section (Exterior) is INVALID"
 			' Val reads only the leading number, so "abc" gives 0 and is rejected, while "5x"
@@ -68,10 +68,10 @@ Partial Friend Class MainForm
 			ws.Range("ULen").Value = ""
 			ws.Range("doubleU1").Value = ""
 		End If
-		ws.Protect("X1ol0O{Abz2TdQ%72mD")
+		ws.Protect("SHEET_PASSWORD")
 		
 		ws = xlSteel.Worksheets("FLS")
-		ws.Unprotect("X1ol0O{Abz2TdQ%72mD")
+		ws.Unprotect("SHEET_PASSWORD")
 		If comboD1.Enabled Then
 			ErrStr = "Detail Category (bottom of bottom flange) NOT Selected"
 			If comboD1.Text = "" Then ErrFound = SynchD1Error(ErrStr)
@@ -93,10 +93,10 @@ Partial Friend Class MainForm
 		' Accepts values above 0 up to and including 1.
 		If (Val(tb1D9.Text) * 1#) <= 0 Or Val(tb1D9.Text) > 1 Then ErrFound = SynchD1Error(ErrStr)
 		ws.Range("CsubL").Value = tb1D9.Text
-		ws.Protect("X1ol0O{Abz2TdQ%72mD")
+		ws.Protect("SHEET_PASSWORD")
 		
 		ws = xlSteel.Worksheets("FLS")
-		ws.Unprotect("X1ol0O{Abz2TdQ%72mD")
+		ws.Unprotect("SHEET_PASSWORD")
 		If comboD3.Enabled Then
 			ErrStr = "Detail Category (top of top flange) NOT Selected"
 			If comboD3.Text = "" Then ErrFound = SynchD1Error(ErrStr)
@@ -108,10 +108,10 @@ Partial Friend Class MainForm
 			ws.Range("DetailCategory3").Value = ""
 			ws.Range("DetailCategory4").Value = ""
 		End If
-		ws.Protect("X1ol0O{Abz2TdQ%72mD")
+		ws.Protect("SHEET_PASSWORD")
 		
 		ws = xlSteel.Worksheets("Vr")
-		ws.Unprotect("X1ol0O{Abz2TdQ%72mD")
+		ws.Unprotect("SHEET_PASSWORD")
 		If comboD5.Enabled Then
 			ErrStr = "Detail Category (web) NOT Selected"
 			If comboD5.Text = "" Then ErrFound = SynchD1Error(ErrStr)
@@ -119,7 +119,7 @@ Partial Friend Class MainForm
 		Else
 			ws.Range("DetailCategory5").Value = ""
 		End If
-		ws.Protect("X1ol0O{Abz2TdQ%72mD")
+		ws.Protect("SHEET_PASSWORD")
 		
 		' Picks the row for the selected span and location. For example, span 2, location 3 and
 		' DivSuper 10 give (2-1+3)*10+2-1 = 41. A result above 32767 makes CShort fail, which ends
@@ -129,7 +129,7 @@ Partial Friend Class MainForm
 		wl2 = xlBook.Worksheets("LIVE2")
 		
 		ws = xlSteel.Worksheets("VIBR")
-		ws.Unprotect("X1ol0O{Abz2TdQ%72mD")
+		ws.Unprotect("SHEET_PASSWORD")
 		
 		Dim ValTmp1, ValTmp2 As Double
 		' Absolute values are compared, so the larger deflection of the two live load sheets is
@@ -142,10 +142,10 @@ Partial Friend Class MainForm
 		' Zero is accepted here, unlike the other numeric inputs, which must be positive.
 		If (Val(tb1D10.Text) * 1#) < 0 Then ErrFound = SynchD1Error(ErrStr)
 		ws.Range("VibLF").Value = tb1D10.Text
-		ws.Protect("X1ol0O{Abz2TdQ%72mD")
+		ws.Protect("SHEET_PASSWORD")
 		
 		ws = xlSteel.Worksheets("WS1")
-		ws.Unprotect("X1ol0O{Abz2TdQ%72mD")
+		ws.Unprotect("SHEET_PASSWORD")
 		
 		' The generic message is used only when no input was rejected; otherwise ErrStr keeps its
 		' last assigned text.

@@ -63,10 +63,10 @@ EventError:
         ' Determine the start of the actual filename.
         Start = 1
         StLen = Len(MyFile)
-        ' Leaves Start one past the last backslash. For "C:\a\b.xlsm" (length 11), the backslashes
+        ' Leaves Start one past the last path separator. For "C:\a\b.xlsm" (length 11), the separators
         ' are at 3 and 5, so Start is 6.
         Do
-            s = InStr(Start, MyFile, "\")
+            s = InStr(Start, MyFile, IO.Path.DirectorySeparatorChar)
             If s = 0 Then Exit Do
             Start = s + 1
         Loop

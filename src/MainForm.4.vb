@@ -50,7 +50,7 @@ Partial Class MainForm
         mlast = 1
         mleng = Len(MySteelFile)
         Do
-            ML = InStr(mlast, MySteelFile, "\")
+            ML = InStr(mlast, MySteelFile, IO.Path.DirectorySeparatorChar)
             If ML = 0 Then Exit Do
             mlast = ML + 1
         Loop
@@ -160,7 +160,7 @@ SSTab1_ErrorHandler:
         lbProgress.Visible = True
         Try
             theClient.DownloadFileAsync(
-                New Uri("http://downloads.example/downloads2/BRIDGsteel Example v" & ModelVersion & ".zip"),
+                New Uri(My.Settings.DownloadLocation & "BRIDGsteel Example v" & ModelVersion & ".zip"),
                 SteelPath & "/BRIDGsteel Example v" & ModelVersion & ".zip")
         Catch ex As Exception
             Cursor.Current = Cursors.Default

@@ -270,8 +270,8 @@ Partial Friend Class MainForm
             coLocation.Text = ""
         Else
             'No location was specified in the Run File
-            If Int(DivSuper / 2) * 2 = DivSuper Then  'Even  - pick midpoint between two central divisions
-                coLocation.Text = Format(DesignIncrement * (DivSuper / 2 - DesignIncrement), "0.000")
+            If Int(DivSuper / 2) * 2 = DivSuper Then  'Even  - pick one division below midspan
+                coLocation.Text = Format(DesignIncrement * (DivSuper / 2 - 1), "0.000")
             Else
                 coLocation.Text = Format(DesignIncrement * ((DivSuper - 1) / 2), "0.000")
             End If

@@ -13,7 +13,7 @@ Partial Friend Class MainForm
         ws = xlSteel.Worksheets("WS1")
         ' Named cells cannot be written while the sheet is protected. Protection is restored after
         ' all the writes.
-        ws.Unprotect(Password:="<sheet-password>")
+        ws.Unprotect(Password:="SHEET_PASSWORD")
         ' Stays False unless a check fails, and any failed check sets it True for the rest of the
         ' click, so one bad value blocks the move to the next tab.
         Dim ERP1 As Boolean
@@ -66,7 +66,7 @@ Partial Friend Class MainForm
         If (Val(tbProp10.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("Prop10").Value = tbProp10.Text
 
-        ws.Protect(Password:="<sheet-password>")
+        ws.Protect(Password:="SHEET_PASSWORD")
         ShowHideP1()
         'Update Label 
         If ERP1 Then

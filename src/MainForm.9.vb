@@ -21,14 +21,14 @@ Partial Friend Class MainForm
         On Error GoTo ErrHandler
 
         ws = xlSteel.Worksheets("WS1")
-        ws.Unprotect(Password:="SHEET_PASSWORD_PLACEHOLDER")
+        ws.Unprotect(Password:="SHEET_PASSWORD")
 
         If obInputGirder.Checked = True Then
             wg = xlSteel.Worksheets("Mr STD")
-            wg.Unprotect(Password:="SHEET_PASSWORD_PLACEHOLDER")
+            wg.Unprotect(Password:="SHEET_PASSWORD")
             If comboSS.Text = "" Then comboSS.Text = "Input Girder Section"
             wg.Range("SectionName1").Value = comboSS.Text
-            wg.Protect(Password:="SHEET_PASSWORD_PLACEHOLDER")
+            wg.Protect(Password:="SHEET_PASSWORD")
 
             ws.Range("P2bP1").Value = ""            'SectionDimensions
             ws.Range("P2bP2").Value = ""
@@ -141,10 +141,10 @@ Partial Friend Class MainForm
             '<<<WS1>>>
         ElseIf obCalcGirder.Checked = True Then
             wg = xlSteel.Worksheets("Mr CUST")
-            wg.Unprotect(Password:="SHEET_PASSWORD_PLACEHOLDER")
+            wg.Unprotect(Password:="SHEET_PASSWORD")
             If tb2bProp0.Text = "" Then tb2bProp0.Text = "Calculated Girder Section"
             wg.Range("SectionName2").Value = tb2bProp0.Text
-            wg.Protect(Password:="SHEET_PASSWORD_PLACEHOLDER")
+            wg.Protect(Password:="SHEET_PASSWORD")
 
             ws.Range("P2aP1").Value = ""            'SectionDimensions
             ws.Range("P2aP2").Value = ""
@@ -227,10 +227,10 @@ Partial Friend Class MainForm
         If Val(tb2Prop1.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
         ws.Range("P2P1").Value = tb2Prop1.Text
 
-        ' For class 1 or 2, Dialog2 asks for elastic or plastic analysis. A result of 1 means the
+        ' For class 1 or 2, Dialog3 asks for elastic or plastic analysis. A result of 1 means the
         ' dialog was accepted.
         If ws.Range("SectionClass").Value <= 2 Then
-            dlg = Dialog2.ShowDialog()
+            dlg = Dialog3.ShowDialog()
             If dlg = 1 Then
                 ' Plastic keeps the computed class in the cell to the right. Elastic writes class
                 ' 3 there and sets the flag one row below to 1.
@@ -270,7 +270,7 @@ Partial Friend Class MainForm
         End If
 
         ' WS1 is protected again before ShowHideSheets runs.
-        ws.Protect(Password:="SHEET_PASSWORD_PLACEHOLDER")
+        ws.Protect(Password:="SHEET_PASSWORD")
         ShowHideSheets()
         ' On a validation failure the status label shows MsgString and the tab stays. Otherwise
         ' the sync button is disabled and tab index 4 is selected.

@@ -1,0 +1,114 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+Imports Microsoft.VisualBasic.ApplicationServices
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs a test on a UI thread of its own: starts the program as MyApplication does, shows
+''' MainForm, and answers its dialogs as a user would, from the Answers queue (a DialogResult for
+''' a message box, a String for a file dialog or an input box, an Action for any other form).
+''' </summary>
+Friend Class Ui
+    Public Form As MainForm
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of Object)
+    Public ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    Private ReadOnly handled As New HashSet(Of Form)
+    Private WithEvents Clock As New System.Windows.Forms.Timer With {.Interval = 30}
+
+    Public Shared Sub Run(test As Action(Of Ui))
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim thread As New Thread(Sub()
+                                     Try
+                                         Dim u As New Ui()
+                                         u.Start()
+                                         test(u)
+                                         u.Clock.Stop()
+                                         u.Form.Dispose()
+                                     Catch ex As Exception
+                                         failure = ExceptionDispatchInfo.Capture(ex)
+                                     End Try
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+        thread.Join()
+        failure?.Throw()
+    End Sub
+
+    Private Sub Start()
+        Global.BRIDGsteel.My.MySettings.Default.BRIDGframePath = Folder
+        Global.BRIDGsteel.My.MySettings.Default.MySteelPath = Folder
+        Clock.Start()
+        Dim app As New Global.BRIDGsteel.My.MyApplication()
+        GetType(WindowsFormsApplicationBase).GetMethod("OnStartup", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(app, {New StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New String() {}))})
+        Form = New MainForm()
+        Form.Show()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a button on its tab as a user does: the tab first, then the button.</summary>
+    Public Sub Click(button As Button)
+        Form.SSTab1.SelectedTab = Tab(button)
+        Application.DoEvents()
+        button.Focus()
+        button.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Public Shared Function Tab(ctl As Control) As TabPage
+        While Not TypeOf ctl Is TabPage
+            ctl = ctl.Parent
+        End While
+        Return CType(ctl, TabPage)
+    End Function
+
+    ''' <summary>Loads both models through the File tab's buttons and their dialogs.</summary>
+    Public Sub LoadModels(Optional frame As Action(Of XLWorkbook) = Nothing, Optional steel As Action(Of XLWorkbook) = Nothing,
+                          Optional forceSync As DialogResult = DialogResult.Yes)
+        Answers.Enqueue(Models.Frame(Folder, frame))
+        Click(Form.cmdLoad)
+        Answers.Enqueue(Models.Steel(Folder, steel))
+        Answers.Enqueue(DialogResult.OK)
+        Answers.Enqueue(DialogResult.OK)
+        Answers.Enqueue(forceSync)
+        Click(Form.cmdLoadSteel)
+    End Sub
+
+    Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
+        handled.RemoveWhere(Function(f) Not f.Visible)
+        For Each shown In Application.OpenForms.Cast(Of Form)().ToList()
+            If shown Is Form OrElse Not shown.Visible OrElse handled.Contains(shown) Then Continue For
+            handled.Add(shown)
+            Dim answer = If(Answers.Count > 0, Answers.Dequeue(), Nothing)
+            Dim owner = Field(shown, "owner")
+            If TypeOf owner Is FileDialog Then
+                CType(Field(owner, "fileNameComboBox"), ComboBox).Text = CStr(answer)
+                CType(Field(owner, "openSaveButton"), Button).PerformClick()
+            ElseIf shown.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(Field(shown, "msgbox_text")))
+                Dim buttons = CType(Field(shown, "buttons"), Button()).Where(Function(b) b IsNot Nothing)
+                Dim chosen = buttons.FirstOrDefault(Function(b) answer IsNot Nothing AndAlso b.DialogResult = CType(answer, DialogResult))
+                If chosen Is Nothing Then chosen = buttons.First()
+                chosen.PerformClick()
+            ElseIf TypeOf answer Is Action(Of Form) Then
+                CType(answer, Action(Of Form))(shown)
+            Else
+                shown.Controls.OfType(Of TextBox)().First().Text = CStr(answer)
+                CType(shown.AcceptButton, Button).PerformClick()
+            End If
+        Next
+    End Sub
+
+    Private Shared Function Field(target As Object, name As String) As Object
+        Dim type = target.GetType()
+        While type IsNot Nothing
+            Dim found = type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+            If found IsNot Nothing Then Return found.GetValue(target)
+            type = type.BaseType
+        End While
+        Return Nothing
+    End Function
+End Class
