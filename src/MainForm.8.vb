@@ -70,12 +70,12 @@ Partial Friend Class MainForm
         ShowHideP1()
         'Update Label 
         If ERP1 Then
-            lbInputStatus.Text = EM
+            lbP1Status.Text = EM
         Else
             ' Only reached when every value is valid. The button stays off and the view moves to
             ' tab index 3.
             cmdSyncP1.Enabled = False
-            lbInputStatus.Text = ""
+            lbP1Status.Text = ""
             SSTab1.SelectTab(3)
         End If
         SSTab1.Focus()

@@ -58,6 +58,24 @@ Friend Class Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Reads back a name's cell (or one beside it) from the saved BRIDGsteel model.</summary>
+    Public Function Cell(name As String, Optional rowOffset As Integer = 0, Optional columnOffset As Integer = 0) As Object
+        Return Models.Cell(Path.Combine(Folder, "Steel.xlsx"), name, rowOffset, columnOffset)
+    End Function
+
+    ''' <summary>A tab's sync succeeded: its button is off, its status clear and the next tab shown.</summary>
+    Public Sub Synced(button As Button, status As Label, nextTab As Integer)
+        Assert.False(button.Enabled, status.Text)
+        Assert.Equal("", status.Text)
+        Assert.Equal(nextTab, Form.SSTab1.SelectedIndex)
+    End Sub
+
+    Public Shared Sub Choose(plastic As Boolean, dialog As Form)
+        CType(dialog, Dialog3).rbPlastic.Checked = plastic
+        CType(dialog, Dialog3).rbElastic.Checked = Not plastic
+        CType(dialog, Dialog3).OK_Button.PerformClick()
+    End Sub
+
     Public Shared Function Tab(ctl As Control) As TabPage
         While Not TypeOf ctl Is TabPage
             ctl = ctl.Parent
@@ -90,7 +108,7 @@ Friend Class Ui
             ElseIf shown.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(Field(shown, "msgbox_text")))
                 Dim buttons = CType(Field(shown, "buttons"), Button()).Where(Function(b) b IsNot Nothing)
-                Dim chosen = buttons.FirstOrDefault(Function(b) answer IsNot Nothing AndAlso b.DialogResult = CType(answer, DialogResult))
+                Dim chosen = buttons.FirstOrDefault(Function(b) TypeOf answer Is DialogResult AndAlso b.DialogResult = CType(answer, DialogResult))
                 If chosen Is Nothing Then chosen = buttons.First()
                 chosen.PerformClick()
             ElseIf TypeOf answer Is Action(Of Form) Then
