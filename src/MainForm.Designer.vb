@@ -971,6 +971,7 @@ Partial Class MainForm
         Me.cmdSyncInput.Size = New System.Drawing.Size(110, 27)
         Me.cmdSyncInput.TabIndex = 20
         Me.cmdSyncInput.Text = "Synchronize"
+        Me.cmdSyncInput.Enabled = False
         '
         'lbInputStatus
         '
@@ -1193,6 +1194,7 @@ Partial Class MainForm
         Me.cmdSyncP1.Size = New System.Drawing.Size(110, 27)
         Me.cmdSyncP1.TabIndex = 28
         Me.cmdSyncP1.Text = "Synchronize"
+        Me.cmdSyncP1.Enabled = False
         '
         'lbP1Status
         '
@@ -1560,6 +1562,7 @@ Partial Class MainForm
         Me.cmdSyncP2.Size = New System.Drawing.Size(110, 27)
         Me.cmdSyncP2.TabIndex = 50
         Me.cmdSyncP2.Text = "Synchronize"
+        Me.cmdSyncP2.Enabled = False
         '
         'lbP2Status
         '
@@ -1831,6 +1834,7 @@ Partial Class MainForm
         Me.cmdSyncP3.Size = New System.Drawing.Size(110, 27)
         Me.cmdSyncP3.TabIndex = 13
         Me.cmdSyncP3.Text = "Synchronize"
+        Me.cmdSyncP3.Enabled = False
         '
         'lbP3Status
         '
@@ -2163,6 +2167,7 @@ Partial Class MainForm
         Me.cmdSyncL1.Size = New System.Drawing.Size(110, 27)
         Me.cmdSyncL1.TabIndex = 12
         Me.cmdSyncL1.Text = "Synchronize"
+        Me.cmdSyncL1.Enabled = False
         '
         'lbL1Status
         '
@@ -2986,6 +2991,7 @@ Partial Class MainForm
         Me.cmdSyncL2.Size = New System.Drawing.Size(110, 27)
         Me.cmdSyncL2.TabIndex = 1
         Me.cmdSyncL2.Text = "Synchronize"
+        Me.cmdSyncL2.Enabled = False
         '
         'lbL3Status
         '
@@ -3315,6 +3321,7 @@ Partial Class MainForm
         Me.cmdSyncD1.Size = New System.Drawing.Size(110, 27)
         Me.cmdSyncD1.TabIndex = 3
         Me.cmdSyncD1.Text = "Synchronize"
+        Me.cmdSyncD1.Enabled = False
         '
         'lbD1Status
         '
@@ -3486,6 +3493,7 @@ Partial Class MainForm
         Me.cmdSyncD2.Size = New System.Drawing.Size(110, 27)
         Me.cmdSyncD2.TabIndex = 2
         Me.cmdSyncD2.Text = "Synchronize"
+        Me.cmdSyncD2.Enabled = False
         '
         'lbD2Status
         '
@@ -3798,6 +3806,7 @@ Partial Class MainForm
         Me.cmdSyncAll.Size = New System.Drawing.Size(150, 27)
         Me.cmdSyncAll.TabIndex = 7
         Me.cmdSyncAll.Text = "Synchronize All"
+        Me.cmdSyncAll.Enabled = False
         '
         'MainForm
         '

@@ -76,7 +76,8 @@ Friend Module Models
             Sheet(wb, "Vf Mf (2)", "ExtGirderS|IntGirderS")
             Sheet(wb, "SHEAR (2)", "FLSShear")
             change?.Invoke(wb)
-            For Each ws In wb.Worksheets
+            ' PrintTitle writes the Titles sheet without unprotecting it.
+            For Each ws In wb.Worksheets.Where(Function(w) w.Name <> "Titles")
                 ws.Protect(Password)
             Next
             Dim file = Path.Combine(folder, "Steel.xlsx")

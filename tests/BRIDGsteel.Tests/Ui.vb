@@ -18,22 +18,42 @@ Friend Class Ui
     Private ReadOnly handled As New HashSet(Of Form)
     Private WithEvents Clock As New System.Windows.Forms.Timer With {.Interval = 30}
 
+    ''' <summary>
+    ''' One UI thread serves every test, as in the program: Mono's WindowsFormsSynchronizationContext
+    ''' posts to the thread that first used it.
+    ''' </summary>
+    Private Shared ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private Shared ReadOnly UiThread As Thread = StartUiThread()
+
+    Private Shared Function StartUiThread() As Thread
+        Dim started As New Thread(Sub()
+                                      For Each job In Work.GetConsumingEnumerable()
+                                          job()
+                                      Next
+                                  End Sub)
+        started.IsBackground = True
+        started.SetApartmentState(ApartmentState.STA)
+        started.Start()
+        Return started
+    End Function
+
     Public Shared Sub Run(test As Action(Of Ui))
         Dim failure As ExceptionDispatchInfo = Nothing
-        Dim thread As New Thread(Sub()
-                                     Try
-                                         Dim u As New Ui()
-                                         u.Start()
-                                         test(u)
-                                         u.Clock.Stop()
-                                         u.Form.Dispose()
-                                     Catch ex As Exception
-                                         failure = ExceptionDispatchInfo.Capture(ex)
-                                     End Try
-                                 End Sub)
-        thread.SetApartmentState(ApartmentState.STA)
-        thread.Start()
-        thread.Join()
+        Dim done As New ManualResetEventSlim()
+        Work.Add(Sub()
+                     Dim u As New Ui()
+                     Try
+                         u.Start()
+                         test(u)
+                     Catch ex As Exception
+                         failure = ExceptionDispatchInfo.Capture(ex)
+                     Finally
+                         u.Clock.Stop()
+                         u.Form?.Dispose()
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
         failure?.Throw()
     End Sub
 
@@ -108,7 +128,7 @@ Friend Class Ui
             ElseIf shown.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(Field(shown, "msgbox_text")))
                 Dim buttons = CType(Field(shown, "buttons"), Button()).Where(Function(b) b IsNot Nothing)
-                Dim chosen = buttons.FirstOrDefault(Function(b) TypeOf answer Is DialogResult AndAlso b.DialogResult = CType(answer, DialogResult))
+                Dim chosen = buttons.FirstOrDefault(Function(b) TypeOf answer Is DialogResult AndAlso b.Text.Replace("&", "") = answer.ToString())
                 If chosen Is Nothing Then chosen = buttons.First()
                 chosen.PerformClick()
             ElseIf TypeOf answer Is Action(Of Form) Then
