@@ -127,8 +127,9 @@ Partial Friend Class MainForm
             If cbPrint.Checked And Nmbr = 0 Then
                 PrintTitle("Span " & coSpan.Text & ", x/L Location " & coLocation.Text, lbSteelFilename.Text, tbProject0.Text)
             ElseIf cbPrint.Checked Then
-                xlSteel.Worksheets(cbPrint.Text).Activate()
-                Dim Used As Excel.Range = xlSteel.Worksheets(cbPrint.Text).UsedRange
+                Dim Sheet As Excel.Worksheet = xlSteel.Worksheets(cbPrint.Text)
+                Sheet.Activate()
+                Dim Used As Excel.Range = Sheet.UsedRange
                 PrintTable(tbProject0.Text, "A1", Used.Columns.Count, 0, Used.Rows.Count, "", "", cbPrint.Text)
             End If
         Next

@@ -54,7 +54,7 @@ Public Class SyncTests
                    u.Answers.Enqueue(New Action(Of Form)(Sub(f) Ui.Choose(True, f)))
                    u.Click(u.Form.cmdSyncP2)
                    Assert.Equal(1000000000.0, u.Cell("P2aP6"))
-                   Assert.Equal("W610x125", Models.Cell(Path.Combine(u.Folder, "Steel.xlsx"), "SectionName1"))
+                   Assert.Equal("W610x125", u.Cell("SectionName1"))
                    Assert.Equal(3.0, u.Cell("SectionClass", 0, 1))
                    u.Synced(u.Form.cmdSyncP2, u.Form.lbP2Status, 4)
                End Sub)
