@@ -25,7 +25,7 @@ Partial Class MainForm
                 SteelPath = FolderBrowser.SelectedPath
                 My.Settings.MySteelPath = SteelPath
                 My.Settings.Save()
-                lbPath.Text = SteelPath
+                lbSteelPath.Text = SteelPath
 
                 Myresp = MsgBox("Click OK to Download Example Workbook (BRIDGsteel Example v" & ModelVersion & ".zip)", vbOKCancel, "BRIDGsteel")
                 If Myresp = 1 Then

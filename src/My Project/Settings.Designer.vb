@@ -46,16 +46,13 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("http://downloads.example/downloads2/")> _
-        Public Property DownloadLocation() As String
+        Public ReadOnly Property DownloadLocation() As String
             Get
                 Return CType(Me("DownloadLocation"), String)
             End Get
-            Set(value As String)
-                Me("DownloadLocation") = value
-            End Set
         End Property
     End Class
 End Namespace

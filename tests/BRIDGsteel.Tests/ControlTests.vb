@@ -5,13 +5,56 @@ Public Class ControlTests
 
     <Fact>
     Sub SetDefaultPath_KeepsTheFolderForTheNextStart()
-        Ui.Run(Sub(u)
-                   u.Form.lbPath.Text = "/models/frame"
-                   u.Click(u.Form.cmdPath)
-                   Global.BRIDGsteel.My.MySettings.Default.Reload()
-                   Assert.Equal("/models/frame", Global.BRIDGsteel.My.MySettings.Default.BRIDGframePath)
-               End Sub)
+        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        StartProgram(folder)
+        Assert.Equal({folder, "C:\Users\Default\Documents\"}, StartProgram(Nothing))
     End Sub
+
+    ''' <summary>
+    ''' Starts BRIDGsteel.exe as its start command does, with its own configuration, in a domain of its
+    ''' own; returns the File tab's two folders, then sets the BRIDGframe folder if one is given.
+    ''' </summary>
+    Private Shared Function StartProgram(folder As String) As String()
+        Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BRIDGsteel.exe")
+        Dim domain = AppDomain.CreateDomain("BRIDGsteel", Nothing, New AppDomainSetup With {.ApplicationBase = AppDomain.CurrentDomain.BaseDirectory, .ConfigurationFile = exe & ".config"})
+        Dim started = CType(domain.CreateInstanceAndUnwrap(GetType(Program).Assembly.FullName, GetType(Program).FullName), Program)
+        Return started.Run(exe, folder)
+    End Function
+
+    Private Class Program
+        Inherits MarshalByRefObject
+        Private folder As String
+        Private shown As String()
+        Private ReadOnly done As New ManualResetEventSlim()
+
+        Function Run(exe As String, folder As String) As String()
+            Me.folder = folder
+            Dim main As New Thread(Sub()
+                                       AddHandler Application.Idle, AddressOf Started
+                                       AppDomain.CurrentDomain.ExecuteAssembly(exe)
+                                   End Sub) With {.IsBackground = True}
+            main.SetApartmentState(ApartmentState.STA)
+            main.Start()
+            done.Wait(TimeSpan.FromSeconds(60))
+            Return shown
+        End Function
+
+        ''' <summary>The program's first idle moment, on its own thread, with MainForm shown.</summary>
+        Private Sub Started(sender As Object, e As EventArgs)
+            RemoveHandler Application.Idle, AddressOf Started
+            Try
+                Ui.Attach(Application.OpenForms.OfType(Of Global.BRIDGsteel.MainForm)().First(),
+                          Sub(u)
+                              shown = {u.Form.lbPath.Text, u.Form.lbSteelPath.Text}
+                              If folder Is Nothing Then Exit Sub
+                              u.Form.lbPath.Text = folder
+                              u.Click(u.Form.cmdPath)
+                          End Sub)
+            Finally
+                done.Set()
+            End Try
+        End Sub
+    End Class
 
     <Fact>
     Sub Tutorial_DownloadsTheExample_UnzipExtractsIt()
@@ -31,7 +74,7 @@ Public Class ControlTests
                                  End Sub)
         server.Start()
         Ui.Run(Sub(u)
-                   Global.BRIDGsteel.My.MySettings.Default.DownloadLocation = "http://127.0.0.1:18765/"
+                   Global.BRIDGsteel.My.MySettings.Default("DownloadLocation") = "http://127.0.0.1:18765/"
                    u.Click(u.Form.cmdTutorial)
                    Dim waited = Stopwatch.StartNew()
                    While Not u.Messages.Any() And waited.Elapsed.TotalSeconds < 20

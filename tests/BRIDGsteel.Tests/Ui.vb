@@ -57,6 +57,17 @@ Friend Class Ui
         failure?.Throw()
     End Sub
 
+    ''' <summary>Drives, on its own thread, a MainForm that the program started itself.</summary>
+    Public Shared Sub Attach(form As MainForm, test As Action(Of Ui))
+        Dim u As New Ui With {.Form = form}
+        u.Clock.Start()
+        Try
+            test(u)
+        Finally
+            u.Clock.Stop()
+        End Try
+    End Sub
+
     Private Sub Start()
         Global.BRIDGsteel.My.MySettings.Default.BRIDGframePath = Folder
         Global.BRIDGsteel.My.MySettings.Default.MySteelPath = Folder
