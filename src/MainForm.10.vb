@@ -7,6 +7,7 @@ Partial Friend Class MainForm
 
     Function SynchP2Error(ByVal EM As String) As Boolean
         MsgBox(EM, MsgBoxStyle.Exclamation, "BRIDGsteel")
+        SynchErrorMessage = EM
         Return True
     End Function
 
@@ -175,7 +176,7 @@ Partial Friend Class MainForm
         ' The tab is left and the button disabled only when every check passed; otherwise the user
         ' stays here to correct the entries.
         If EMOps Then
-            lbP3Status.Text = EM
+            lbP3Status.Text = SynchErrorMessage
         Else
             EMSuperDL = "Verify Superimposed Dead Load factors on Loads 1"
             EMSuperDL = EMSuperDL & vbCr & "are consistent with the Load Case"
@@ -219,6 +220,7 @@ ErrorHandler:
     ''' </summary>
     Function SynchP3Error(ByVal EM As String) As Boolean
         MsgBox(EM, MsgBoxStyle.Exclamation, "BRIDGsteel")
+        SynchErrorMessage = EM
         Return True
     End Function
 

@@ -107,8 +107,8 @@ Partial Friend Class MainForm
 		ws.Range("MaxShear2").Offset(3, 0).Value = wf.Range("ConstrSuper1").Offset(SuperNum, 8).Value
 		ws.Range("MaxShear2").Offset(3, 1).Value = wf.Range("ConstrSuper1").Offset(SuperNum, 9).Value
 
-		' Each sheet is reprotected only after all its writes. A sheet left by Exit Sub or L0
-		' stays unprotected.
+		' Each sheet is reprotected only after all its writes, or before an Exit Sub. A sheet
+		' left by L0 stays unprotected.
 		ws.Protect(Password:="SHEET_PASSWORD")
 
 		ws = xlSteel.Worksheets("DEAD-SIDL")
@@ -163,7 +163,9 @@ Partial Friend Class MainForm
 				ws.Range("LperMeter").Offset(6, 1).Value = wf2.Range("USIDL43").Value
 			Case Else
 				MsgBox("Invalid Span Entered", MsgBoxStyle.Exclamation, "BRIDGsteel")
-				' Returning here leaves CONSTR already written and DEAD-SIDL and WS1 unprotected.
+				' Returning here leaves CONSTR already written. DEAD-SIDL and WS1 are protected again.
+				ws.Protect(Password:="SHEET_PASSWORD")
+				wd.Protect(Password:="SHEET_PASSWORD")
 				Exit Sub
 		End Select
 
@@ -243,6 +245,8 @@ Partial Friend Class MainForm
 				ws.Range("DSmom").Offset(19, 2).Value = tb1LD3b.Text
 			Else
 				MsgBox("Max/Min not selected for Dead Loads", MsgBoxStyle.Information, "BRIDGsteel")
+				ws.Protect(Password:="SHEET_PASSWORD")
+				wd.Protect(Password:="SHEET_PASSWORD")
 				Exit Sub
 			End If
 
@@ -316,6 +320,8 @@ Partial Friend Class MainForm
 				End If
 			Else
 				MsgBox("Max/Min not selected for Uniform Superimposed Dead Loads", MsgBoxStyle.Information, "BRIDGsteel")
+				ws.Protect(Password:="SHEET_PASSWORD")
+				wd.Protect(Password:="SHEET_PASSWORD")
 				Exit Sub
 			End If
 		ElseIf ob1Lb.Checked Then '-----------------Case - Apply Strength I Moments and Axial Forces to Deck/Haunches
@@ -332,9 +338,7 @@ Partial Friend Class MainForm
 		wd.Protect(Password:="SHEET_PASSWORD")
 
 		If StopRoutine = True Then
-			' ErrorControl holds the message of the last check that ran, which is not always the
-			' one that failed.
-			lbL1Status.Text = ErrorControl
+			lbL1Status.Text = SynchErrorMessage
 		Else
 			' Disabling the button after a clean run stops a second sync until something enables
 			' it again.

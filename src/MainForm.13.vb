@@ -223,7 +223,7 @@ Partial Friend Class MainForm
         Else
             ws.Range("IncludeSoil").Value = ""
         End If
-        ws.Unprotect(xOFFICIAL)
+        ws.Protect(xOFFICIAL)
         'DATA for Extra LS-P Locations and Forces
         If ob1Lb.Checked Then
             ' The extra location sheets are written only when ob1Lb is checked. Otherwise they
@@ -270,8 +270,10 @@ Partial Friend Class MainForm
             ws.Unprotect(xOFFICIAL)
             ' These two boxes are checked only while enabled. A disabled box's text is still
             ' written.
+            errMsg = "SLS-P (2) Location (Exterior) is INVALID"
             If tb2L18a.Enabled And Not IsNumeric(tb2L18a.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ws.Range("_tb2L18a").Value = tb2L18a.Text
+            errMsg = "SLS-P (2) Location (Interior) is INVALID"
             If tb2L18b.Enabled And Not IsNumeric(tb2L18b.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ws.Range("_tb2L18b").Value = tb2L18b.Text
             ws.Protect(xOFFICIAL)
@@ -396,7 +398,7 @@ Partial Friend Class MainForm
         If ErrAtAll Then
             ' Failed checks leave the button enabled and the tab unchanged, so the user can
             ' correct the fields and sync again.
-            lbL2Status.Text = errMsg
+            lbL2Status.Text = SynchErrorMessage
         Else
             ' After a successful sync the button stays disabled until something else enables
             ' it. The view then moves to tab 8.

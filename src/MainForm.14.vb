@@ -10,6 +10,7 @@ Partial Class MainForm
     ''' </summary>
     Public Function SynchL2Error(ByVal EM As String) As Boolean
         MsgBox(EM, MsgBoxStyle.Exclamation, "BRIDGsteel")
+        SynchErrorMessage = EM
         Return True
     End Function
 #End Region

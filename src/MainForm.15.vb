@@ -147,9 +147,9 @@ Partial Friend Class MainForm
 		ws = xlSteel.Worksheets("WS1")
 		ws.Unprotect("SHEET_PASSWORD")
 		
-		' The generic message is used only when no input was rejected; otherwise ErrStr keeps its
-		' last assigned text.
-		If Not ErrFound Then ErrStr = "Fix Error(s) Reported on Worksheet(s)"
+		' The generic message is used only when no input was rejected; otherwise ErrStr takes the
+		' message of the rejected input.
+		If ErrFound Then ErrStr = SynchErrorMessage Else ErrStr = "Fix Error(s) Reported on Worksheet(s)"
 		
 		' Each check runs only while no error is found, so the first sheet in this order that
 		' reports an error is the one flagged.

@@ -80,6 +80,7 @@ Partial Friend Class MainForm
 
     Function SynchD1Error(ByVal EM As String) As Boolean
         MsgBox(EM, MsgBoxStyle.Exclamation, "BRIDGsteel")
+        SynchErrorMessage = EM
         Return True
     End Function
 

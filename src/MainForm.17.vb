@@ -25,7 +25,7 @@ Partial Friend Class MainForm
         ws.Protect(Password:="SHEET_PASSWORD")
         ShowHideSheets()
         If ERInput Then
-            lbInputStatus.Text = EM
+            lbInputStatus.Text = SynchErrorMessage
         Else
             cmdSyncInput.Enabled = False
             lbInputStatus.Text = ""
@@ -99,7 +99,7 @@ ErrHandler:
         ws.Protect("SHEET_PASSWORD")
 
         If ErrFound Then
-            lbD2Status.Text = ErrStr
+            lbD2Status.Text = SynchErrorMessage
         Else
             cmdSyncD2.Enabled = False
             lbD2Status.Text = ""

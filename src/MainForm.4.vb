@@ -124,8 +124,8 @@ SSTab1_ErrorHandler:
                 MsgBox("File is Locked (Read Only)", vbExclamation, "BRIDGsteel")
             Case 432
                 MsgBox("File Not Found", vbExclamation, "BRIDGsteel")
-                Me.lbFilename.Text = ""
-                FileStatus = ""
+                Me.lbSteelFilename.Text = ""
+                SteelStatus = ""
 
             Case 9
                 MsgBox("File Loaded is NOT a BRIDGsteel File", vbExclamation, "BRIDGsteel")
@@ -156,6 +156,7 @@ SSTab1_ErrorHandler:
 
         AddHandler theClient.DownloadProgressChanged, AddressOf client_ProgressChanged
         AddHandler theClient.DownloadFileCompleted, AddressOf client_DownloadCompleted
+        MyBytes = 0
         ProgressBar1.Visible = True
         lbProgress.Visible = True
         Try
@@ -179,9 +180,12 @@ SSTab1_ErrorHandler:
         recdbyte = Double.Parse(e.BytesReceived.ToString())
         totbyte = Double.Parse(e.TotalBytesToReceive.ToString())
         pct = recdbyte / totbyte * 100
-        MyBytes = e.BytesReceived
+        ' Only a download with all its bytes (or with no length to compare) counts as received.
+        If totbyte <= 0 Or recdbyte = totbyte Then MyBytes = e.BytesReceived
         Cursor.Current = Cursors.WaitCursor
 
+        ' A server that sends no length gives a total of -1, and so no percentage to show.
+        If totbyte <= 0 Then Exit Sub
         pctCurrent = Integer.Parse(Math.Truncate(pct).ToString())
         ProgressBar1.Value = pctCurrent
 
@@ -193,11 +197,12 @@ SSTab1_ErrorHandler:
         ProgressBar1.Visible = False
         lbProgress.Visible = False
         Dim Msg As String
-        If MyBytes > 0 Then
+        If MyBytes > 0 And e.Error Is Nothing Then
             cmdUnzip.Visible = True
             Msg = "Download Complete"
             Msg = Msg & vbCr & "Click the Unzip Button"
         Else
+            cmdUnzip.Visible = False
             Msg = "File NOT Downloaded"
             Msg = Msg & vbCr & "check internet connection or call support (555-010-0199)"
 

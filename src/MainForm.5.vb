@@ -29,7 +29,7 @@ Partial Friend Class MainForm
         Cursor.Current = Cursors.WaitCursor
 
         ' The form is disabled so no input arrives while the sheets are being read. It is
-        ' re-enabled only at the end of a successful load.
+        ' enabled again at the end of the load, or in PROC_ERR when an error stops it.
         Enabled = False
 
         ' This stays "Loading" if an error occurs. It becomes "Loaded" only after every field and
@@ -294,12 +294,14 @@ Partial Friend Class MainForm
                 tb1LU2b.Text = ""
                 tb1LU3b.Text = ""
                 tb1LU4b.Text = ""
+                tb1LU5b.Text = ""
             Else
                 ob1LUb.Checked = True
                 tb1LU1a.Text = ""
                 tb1LU2a.Text = ""
                 tb1LU3a.Text = ""
                 tb1LU4a.Text = ""
+                tb1LU5a.Text = ""
                 tb1LU1b.Text = ws.Range("DSmom").Offset(22, 2).Value
                 tb1LU2b.Text = ws.Range("DSmom").Offset(23, 2).Value
                 tb1LU3b.Text = ws.Range("DSmom").Offset(24, 2).Value
@@ -560,6 +562,7 @@ Partial Friend Class MainForm
 PROC_ERR:
         Cursor.Current = Cursors.Default
         Show()
+        Enabled = True
         Dim lError As Integer = Err.Number
         MsgBox("Error Number - LoadSteelData() " + CStr(Err.Number) + " " + Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "BRIDGsteel")
     End Sub

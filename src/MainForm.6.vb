@@ -15,7 +15,7 @@ Partial Friend Class MainForm
         ws.Range(Start).Select()
         MyRows = 0
         ' An empty start cell returns 0 before the loop runs.
-        If ws.Range(Start).Offset(0, 0).Value = Nothing Then Exit Sub
+        If ws.Range(Start).Offset(0, 0).Value Is Nothing Then Exit Sub
 
         While (True)
             ' After n rows have been counted, this reads the cell n rows below Start.

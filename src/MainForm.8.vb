@@ -5,6 +5,7 @@ Partial Friend Class MainForm
 
     Function SynchInputError(ByVal EM As String) As Boolean
         MsgBox(EM, vbExclamation, "BRIDGsteel")
+        SynchErrorMessage = EM
         Return True
     End Function
 
@@ -70,7 +71,7 @@ Partial Friend Class MainForm
         ShowHideP1()
         'Update Label 
         If ERP1 Then
-            lbP1Status.Text = EM
+            lbP1Status.Text = SynchErrorMessage
         Else
             ' Only reached when every value is valid. The button stays off and the view moves to
             ' tab index 3.
@@ -104,6 +105,7 @@ ErrHandler:
     ''' </summary>
     Function SynchP1Error(ByVal EM As String) As Boolean
         MsgBox(EM, vbExclamation, "BRIDGsteel")
+        SynchErrorMessage = EM
         Return True
     End Function
 

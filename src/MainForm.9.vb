@@ -216,6 +216,7 @@ Partial Friend Class MainForm
             ws.Range("P2bN3").Offset(1, 0).Value = tb2Prop5.Text
         Else
             MsgBox("Select either Input or Calculate (Girder Properties)", vbOKOnly + vbExclamation, "BRIDGsteel")
+            ws.Protect(Password:="SHEET_PASSWORD")
             Exit Sub
         End If
         '<<<WS1>>>
@@ -272,10 +273,10 @@ Partial Friend Class MainForm
         ' WS1 is protected again before ShowHideSheets runs.
         ws.Protect(Password:="SHEET_PASSWORD")
         ShowHideSheets()
-        ' On a validation failure the status label shows MsgString and the tab stays. Otherwise
-        ' the sync button is disabled and tab index 4 is selected.
+        ' On a validation failure the status label shows the failed check's message and the tab
+        ' stays. Otherwise the sync button is disabled and tab index 4 is selected.
         If ErrStatus Then
-            lbP2Status.Text = MsgString
+            lbP2Status.Text = SynchErrorMessage
         Else
             cmdSyncP2.Enabled = False
             lbP2Status.Text = ""

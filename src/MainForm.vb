@@ -51,6 +51,11 @@ Partial Friend Class MainForm
     Public FileStatus As String
     Public SteelStatus As String
     ''' <summary>
+    ''' The message of the last entry that a Synchronize check refused (set by the SynchXxError
+    ''' functions), which the tab's status label shows after the sync.
+    ''' </summary>
+    Public SynchErrorMessage As String
+    ''' <summary>
     ''' Starts as False until something sets it.
     ''' </summary>
     Public Loading As Boolean

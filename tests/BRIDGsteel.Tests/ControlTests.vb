@@ -57,7 +57,7 @@ Public Class ControlTests
     End Class
 
     <Fact>
-    Sub Tutorial_DownloadsTheExample_UnzipExtractsIt()
+    Sub Tutorial_DownloadsTheExample_UnzipExtractsIt_ABrokenDownloadIsNotComplete()
         Dim zip = New MemoryStream()
         Using archive As New Ionic.Zip.ZipFile()
             archive.AddEntry("Example.xlsx", "example")
@@ -71,24 +71,38 @@ Public Class ControlTests
                                      context.Response.ContentLength64 = zip.Length
                                      context.Response.OutputStream.Write(zip.ToArray(), 0, CInt(zip.Length))
                                      context.Response.Close()
+                                     ' The second download breaks off halfway.
+                                     context = listener.GetContext()
+                                     context.Response.ContentLength64 = zip.Length
+                                     context.Response.OutputStream.Write(zip.ToArray(), 0, CInt(zip.Length) \ 2)
+                                     context.Response.Abort()
                                  End Sub)
         server.Start()
         Ui.Run(Sub(u)
                    Global.BRIDGsteel.My.MySettings.Default("DownloadLocation") = "http://127.0.0.1:18765/"
                    u.Click(u.Form.cmdTutorial)
-                   Dim waited = Stopwatch.StartNew()
-                   While Not u.Messages.Any() And waited.Elapsed.TotalSeconds < 20
-                       Application.DoEvents()
-                       Thread.Sleep(20)
-                   End While
+                   WaitForMessages(u, 1)
                    Assert.Equal("Download Complete" & vbCr & "Click the Unzip Button", u.Messages.Single())
                    Assert.True(File.Exists(Path.Combine(u.Folder, "BRIDGsteel Example v.zip")))
                    Assert.True(u.Form.cmdUnzip.Visible)
                    u.Click(u.Form.cmdUnzip)
                    Assert.Equal("example", File.ReadAllText(Path.Combine(u.Folder, "Example.xlsx")))
                    Assert.False(u.Form.cmdUnzip.Visible)
+                   u.Answers.Enqueue(DialogResult.OK)
+                   u.Click(u.Form.cmdTutorial)
+                   WaitForMessages(u, 4)
+                   Assert.StartsWith("File NOT Downloaded", u.Messages.Last())
+                   Assert.False(u.Form.cmdUnzip.Visible)
                End Sub)
         listener.Stop()
+    End Sub
+
+    Private Shared Sub WaitForMessages(u As Ui, count As Integer)
+        Dim waited = Stopwatch.StartNew()
+        While u.Messages.Count < count And waited.Elapsed.TotalSeconds < 20
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
     End Sub
 
     <Fact>

@@ -53,6 +53,15 @@ Public Class StartAndLoadTests
     End Sub
 
     <Fact>
+    Sub LoadSteel_AMissingName_IsReportedAndTheFormStaysUsable()
+        Ui.Run(Sub(u)
+                   u.LoadModels(steel:=Sub(wb) wb.DefinedNames.Delete("VibLF"))
+                   Assert.StartsWith("Error Number - LoadSteelData() 1004", u.Messages.Last())
+                   Assert.True(u.Form.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub LoadSteel_BeforeTheFrameModel_IsRefused()
         Ui.Run(Sub(u)
                    u.Click(u.Form.cmdLoadSteel)
