@@ -1,6 +1,5 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.IO
-Imports Microsoft.Office.Core
 Imports System.Runtime.InteropServices
 Partial Friend Class MainForm
     Inherits System.Windows.Forms.Form

@@ -1,5 +1,4 @@
-Imports ExcelNum = Microsoft.Office.Interop.Excel
-Imports System.Management
+Imports Excel = Microsoft.Office.Interop.Excel
 
 Partial Friend Class MainForm
     Inherits System.Windows.Forms.Form
@@ -33,7 +32,7 @@ Partial Friend Class MainForm
     Private Sub PrintTitle(ByRef MyTitle1 As String, ByRef MyTitle2 As String, ByRef MyProject As String)
 
         ws = xlSteel.Worksheets.Item("Titles")
-        ws.Visible = ExcelNum.XlSheetVisibility.xlSheetVisible
+        ws.Visible = Excel.XlSheetVisibility.xlSheetVisible
         ws.Activate()
         ws.Range("A10").Value = MyTitle1
         ws.Range("A11").Value = MyTitle2
@@ -59,7 +58,7 @@ Partial Friend Class MainForm
             .HeaderMargin = ExcelGlobal_definst.Application.InchesToPoints(0.5)
             .FooterMargin = ExcelGlobal_definst.Application.InchesToPoints(0.5)
             .LeftMargin = ExcelGlobal_definst.Application.InchesToPoints(0.75)
-            .Orientation = ExcelNum.XlPageOrientation.xlPortrait
+            .Orientation = Excel.XlPageOrientation.xlPortrait
             .Zoom = 100
             ' With both fit options off, the page prints at a fixed 100% scale.
             .FitToPagesWide = False
@@ -75,7 +74,7 @@ Partial Friend Class MainForm
 
         ws.PageSetup.PrintArea = ""
         ws.Range("A1").Select()
-        ws.Visible = ExcelNum.XlSheetVisibility.xlSheetHidden
+        ws.Visible = Excel.XlSheetVisibility.xlSheetHidden
 
     End Sub
 
@@ -92,13 +91,13 @@ Partial Friend Class MainForm
         Dim StartRow As Short = ws.Range(Start).Row
         Dim StartCol As Short = ws.Range(Start).Column
 
-        Dim HArea2, HArea3 As ExcelNum.Range
+        Dim HArea2, HArea3 As Excel.Range
         ' If TitleHeight is larger than the rows above Start, Cells raises an error, and control
         ' goes to L0.
         HArea2 = ws.Cells(StartRow - TitleHeight, StartCol)
         HArea3 = ws.Cells(StartRow + BodyHeight - 1, StartCol + TitleWidth - 1)
 
-        Dim HArea As ExcelNum.Range
+        Dim HArea As Excel.Range
         HArea = ws.Range(HArea2, HArea3)
         HArea.Select()
 
@@ -135,7 +134,7 @@ Partial Friend Class MainForm
         End If
 
         ' With the default arguments this is an absolute A1 address such as "$C$7:$J$29".
-        Dim MyPrintArea As String = HArea.Address(, , ExcelNum.XlReferenceStyle.xlA1, ,)
+        Dim MyPrintArea As String = HArea.Address(, , Excel.XlReferenceStyle.xlA1, ,)
 
         With ws.PageSetup
             .PrintArea = MyPrintArea
@@ -151,7 +150,7 @@ Partial Friend Class MainForm
             .HeaderMargin = ExcelGlobal_definst.Application.InchesToPoints(0.4)
             .FooterMargin = ExcelGlobal_definst.Application.InchesToPoints(0.4)
             .LeftMargin = ExcelGlobal_definst.Application.InchesToPoints(0.5)
-            .Orientation = ExcelNum.XlPageOrientation.xlPortrait
+            .Orientation = Excel.XlPageOrientation.xlPortrait
             ' Zoom must be False for FitToPagesWide to apply. The table is then scaled to one page
             ' wide, with as many pages tall as it needs.
             .Zoom = False

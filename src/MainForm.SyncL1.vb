@@ -2,15 +2,10 @@ Option Strict Off
 Option Explicit On
 
 Imports System
-Imports System.Data.OleDb
 Imports System.Math
 Imports VB = Microsoft.VisualBasic
-Imports Compr = Ionic.Zip
 
 Imports Excel = Microsoft.Office.Interop.Excel
-
-Imports xlTopLeft = Microsoft.Office.Interop.Excel.XlFindLookAt
-Imports xlByColumns = Microsoft.Office.Interop.Excel.XlDirection
 
 Partial Friend Class MainForm
 	Inherits System.Windows.Forms.Form

@@ -1,6 +1,3 @@
-Imports BRIDGsteel.clsSuper
-Imports BRIDGsteel.clsMember
-Imports BRIDGsteel.clsWS1
 Imports Ionic.Zip
 Imports Microsoft.Office.Interop
 

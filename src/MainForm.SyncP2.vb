@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports Excel = Microsoft.Office.Interop.Excel
-Imports System.String
 
 Partial Friend Class MainForm
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,3 @@
-Imports System.Management
 Partial Friend Class MainForm
     Inherits System.Windows.Forms.Form
 

@@ -1,10 +1,8 @@
-Imports System.Xml.XPath
-Imports System.Drawing.Drawing2D
 Imports System.Math
 Partial Class MainForm
     Inherits System.Windows.Forms.Form
-#Region "Синхронизация"
-#Region "Ошибка синхронизации"
+#Region "Synchronization"
+#Region "Synchronization Error"
     ''' <summary>
     ''' Blocks on the modal warning, then always returns True once dismissed.
     ''' </summary>
