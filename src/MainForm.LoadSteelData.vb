@@ -11,10 +11,10 @@ Partial Friend Class MainForm
         Dim sDesign As String
         Dim Latt As Short
         Dim nFound As Short
-        Dim sSpan1 As String
+        Dim DesignLocation As String
         Dim LocX As Single
         Dim j As Short
-        Dim NumberOfPad As Single
+        Dim DesignIncrement As Single
         Dim bSidewalks As Boolean
         Dim bDetail1 As Boolean
         Dim bDetail2 As Boolean
@@ -94,7 +94,7 @@ Partial Friend Class MainForm
         bDetail5 = True
 
         '*** Demo Version
-        NumberOfPad = 1 / DivSuper
+        DesignIncrement = 1 / DivSuper
 
         coLocation.Items.Clear()
 
@@ -102,14 +102,14 @@ Partial Friend Class MainForm
             ' This adds DivSuper + 1 entries, from 0.000 to 1.000 inclusive. With DivSuper = 10
             ' they are 0.000, 0.100, ... 1.000.
             For j = 0 To DivSuper
-                sSpan1 = Format(NumberOfPad * j, "0.000")
-                coLocation.Items.Add(sSpan1)
+                DesignLocation = Format(DesignIncrement * j, "0.000")
+                coLocation.Items.Add(DesignLocation)
             Next j
-            sSpan1 = Format(LocX, "0.000")
-            ' FindString matches a prefix, not the whole text. Because every item and sSpan1 use
-            ' the same "0.000" format, a hit is an exact match. It returns -1 when nothing
-            ' matches.
-            nFound = coLocation.FindString(sSpan1)
+            DesignLocation = Format(LocX, "0.000")
+            ' FindString matches a prefix, not the whole text. Because every item and
+            ' DesignLocation use the same "0.000" format, a hit is an exact match. It returns -1
+            ' when nothing matches.
+            nFound = coLocation.FindString(DesignLocation)
             If nFound = -1 Then
                 s = "WARNING x/L Location in BRIDGsteel model"
                 s = s + vbCr + "Does NOT Match BRIDGframe model"
@@ -129,9 +129,9 @@ Partial Friend Class MainForm
             ' In demo mode the single location sits at or just below midspan. With an odd DivSuper
             ' of 9 it is 4/9 = 0.444. With an even DivSuper of 10 it is 0.5 - 0.1 = 0.400.
             If Not (Int(DivSuper / 2) * 2 = DivSuper) Then
-                coLocation.Text = Format(NumberOfPad * ((DivSuper - 1) / 2), "0.000")
+                coLocation.Text = Format(DesignIncrement * ((DivSuper - 1) / 2), "0.000")
             Else
-                coLocation.Text = Format(NumberOfPad * (DivSuper / 2) - NumberOfPad, "0.000")
+                coLocation.Text = Format(DesignIncrement * (DivSuper / 2) - DesignIncrement, "0.000")
             End If
             coLocation.Items.Add(coLocation.Text)
             MsgBox("Demo Mode, Design Restricted to 1 Location", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "BRIDGsteel")

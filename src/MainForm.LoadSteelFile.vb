@@ -10,7 +10,7 @@ Partial Class MainForm
         Dim SteelVer As String = Nothing
         Dim Myresp As String, MyMsg As String
         Dim fileIsOpen As Boolean = False
-        On Error GoTo SSTab1_ErrorHandler
+        On Error GoTo LoadSteelFile_ErrorHandler
         cmdUnzip.Visible = False
         SteelPath = My.Settings.MySteelPath
         If SteelPath = "C:\Users\Default\Documents\" Then
@@ -116,7 +116,7 @@ Partial Class MainForm
         LoadSteelData()
 
         Exit Sub
-SSTab1_ErrorHandler:
+LoadSteelFile_ErrorHandler:
         Cursor.Current = Cursors.Default
         Me.Show()
         Select Case Err.Number

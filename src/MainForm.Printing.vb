@@ -85,7 +85,7 @@ Partial Friend Class MainForm
     ''' </summary>
     Private Sub PrintTable(ByRef MyProject As String, ByRef Start As String, ByRef TitleWidth As Short, ByRef TitleHeight As Short, ByRef BodyHeight As Short, ByRef TitleRows As String, ByRef TitleCols As String, ByRef Sheet As String)
 
-        On Error GoTo L0
+        On Error GoTo ErrHandler
 
         ws = xlSteel.ActiveSheet
         Dim StartRow As Short = ws.Range(Start).Row
@@ -93,7 +93,7 @@ Partial Friend Class MainForm
 
         Dim HArea2, HArea3 As Excel.Range
         ' If TitleHeight is larger than the rows above Start, Cells raises an error, and control
-        ' goes to L0.
+        ' goes to ErrHandler.
         HArea2 = ws.Cells(StartRow - TitleHeight, StartCol)
         HArea3 = ws.Cells(StartRow + BodyHeight - 1, StartCol + TitleWidth - 1)
 
@@ -174,7 +174,7 @@ Partial Friend Class MainForm
 
         Exit Sub
 
-L0:
+ErrHandler:
         Select Case Err.Number
             Case 440
                 MsgBox("User Cancelled Anaysis Macro", 48, "BRIDGsteel")
@@ -213,7 +213,7 @@ L0:
 
     Private Function IsExcel() As Boolean
 
-        On Error GoTo L0
+        On Error GoTo ErrHandler
 
         wd = xlBook.Worksheets.Item("DEFINE")
         ' The match is exact, including the four leading spaces.
@@ -227,7 +227,7 @@ L0:
 
         Exit Function
 
-L0:
+ErrHandler:
 
         Select Case Err.Number
             ' This error falls through to the "not found" message below instead of the generic
@@ -246,7 +246,7 @@ L0:
 
     End Function
 
-    Private Sub Form1_Load(eventSender As Object, eventArgs As EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(eventSender As Object, eventArgs As EventArgs) Handles MyBase.Load
 
         Dim TextOut As String
 
@@ -303,7 +303,7 @@ L0:
         ReadIni()
 
     End Sub
-    Private Sub Form1_FormClosing(eventSender As Object, eventArgs As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub MainForm_FormClosing(eventSender As Object, eventArgs As FormClosingEventArgs) Handles Me.FormClosing
         Loading = True
 
         Try

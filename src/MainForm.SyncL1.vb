@@ -26,7 +26,7 @@ Partial Friend Class MainForm
 		
 		StopRoutine = False
 		
-		On Error GoTo L0
+		On Error GoTo ErrHandler
 		
 		ws = xlSteel.Worksheets("CONSTR")
 		ws.Unprotect(Password:="SHEET_PASSWORD")
@@ -103,7 +103,7 @@ Partial Friend Class MainForm
 		ws.Range("MaxShear2").Offset(3, 1).Value = wf.Range("ConstrSuper1").Offset(SuperNum, 9).Value
 
 		' Each sheet is reprotected only after all its writes, or before an Exit Sub. A sheet
-		' left by L0 stays unprotected.
+		' left by ErrHandler stays unprotected.
 		ws.Protect(Password:="SHEET_PASSWORD")
 
 		ws = xlSteel.Worksheets("DEAD-SIDL")
@@ -349,7 +349,7 @@ Partial Friend Class MainForm
 		
 		Exit Sub
 		
-L0: 
+ErrHandler: 
 		' Excel errors raised by any write land here. The sheets are not reprotected on this path.
 		Select Case Err.Number
 			

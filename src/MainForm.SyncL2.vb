@@ -10,10 +10,10 @@ Partial Friend Class MainForm
         Dim errMsg As String = Nothing
         Dim ErrAtAll As Boolean = False
         Dim WSpLocation As Short
-        Const xOFFICIAL As String = "SHEET_PASSWORD"
-        ' From here on, any error jumps to DbError and skips every later write. Sheets already
+        Const SheetPassword As String = "SHEET_PASSWORD"
+        ' From here on, any error jumps to ErrHandler and skips every later write. Sheets already
         ' written keep their new values.
-        On Error GoTo DbError
+        On Error GoTo ErrHandler
         ' Turns span and location into a row offset below each "...Super" anchor. Each span
         ' takes DivSuper + 1 rows, and location runs along the span. For example, span 2,
         ' location 0.5 and DivSuper 10 give (1 + 0.5) * 10 + 2 - 1 = 16. The Double result is
@@ -26,7 +26,7 @@ Partial Friend Class MainForm
         ws = xlSteel.Worksheets("LIVE")
         ' Each sheet is unprotected before writing and protected again after. Excel rejects
         ' writes to locked cells on a protected sheet.
-        ws.Unprotect(xOFFICIAL)
+        ws.Unprotect(SheetPassword)
         errMsg = "Live SLS Factor is INVALID"
         ' Val reads only a leading number, so non-numeric text reads as 0 and passes this
         ' check. Only negative factors are flagged. The check does not stop the write below:
@@ -59,11 +59,11 @@ Partial Friend Class MainForm
         ws.Range("MaxMtruck2").Offset(2, 0).Value = wf.Range("MaxL2Super").Offset(WSpLocation, 5).Value
         ws.Range("MaxMtruck2").Offset(1, 0).Value = wf.Range("MaxL2Super").Offset(WSpLocation, 9).Value
         ws.Range("MaxMtruck2").Offset(3, 0).Value = wf.Range("MaxL2Super").Offset(WSpLocation, 12).Value
-        ws.Protect(xOFFICIAL)
+        ws.Protect(SheetPassword)
         'brakeforce
         wf = xlBook.Worksheets("BRAKE")
         wss = xlSteel.Worksheets("WS1")
-        wss.Unprotect(xOFFICIAL)
+        wss.Unprotect(SheetPassword)
         ' Rows 0, 8 and 16 under each anchor receive result columns 2, 3 and 4.
         wss.Range("BPos").Value = wf.Range("BPSuper").Offset(WSpLocation, 2).Value
         wss.Range("BPos").Offset(8, 0).Value = wf.Range("BPSuper").Offset(WSpLocation, 3).Value
@@ -71,12 +71,12 @@ Partial Friend Class MainForm
         wss.Range("BNeg").Value = wf.Range("BNSuper").Offset(WSpLocation, 2).Value
         wss.Range("BNeg").Offset(8, 0).Value = wf.Range("BNSuper").Offset(WSpLocation, 3).Value
         wss.Range("BNeg").Offset(16, 0).Value = wf.Range("BNSuper").Offset(WSpLocation, 4).Value
-        wss.Protect(xOFFICIAL)
+        wss.Protect(SheetPassword)
         'pedestrian
         wf = xlBook.Worksheets("PED")
         ' WS1 was protected at the end of the braking block, so it is unprotected again here.
         wss = xlSteel.Worksheets("WS1")
-        wss.Unprotect(xOFFICIAL)
+        wss.Unprotect(SheetPassword)
         wss.Range("PedPM").Value = wf.Range("MaxPSuper").Offset(WSpLocation, 2).Value
         ' The cell value is converted to Double. A cell holding text that is not a number
         ' raises error 13.
@@ -102,10 +102,10 @@ Partial Friend Class MainForm
         wss.Range("PedNS").Value = wf.Range("MaxPSuper").Offset(WSpLocation, 13).Value
         wss.Range("PedNScM").Value = wf.Range("MaxPSuper").Offset(WSpLocation, 14).Value
         wss.Range("PedNScA").Value = wf.Range("MaxPSuper").Offset(WSpLocation, 15).Value
-        wss.Protect(xOFFICIAL)
+        wss.Protect(SheetPassword)
         ' K
         ws = xlSteel.Worksheets("K")
-        ws.Unprotect(xOFFICIAL)
+        ws.Unprotect(SheetPassword)
         errMsg = "'K' SLS Factor is INVALID"
         ' Same rule as the live factors: only negatives are flagged, and the text is written
         ' regardless.
@@ -155,10 +155,10 @@ Partial Friend Class MainForm
         ws.Range("DShrink").Offset(20, 0).Value = wf.Range("DSSuper").Offset(WSpLocation, 4).Value
         ws.Range("DShrink").Offset(20, 1).Value = wf.Range("DSSuper").Offset(WSpLocation, 5).Value
         ws.Range("DShrink").Offset(29, 1).Value = wf.Range("DSSuper").Offset(WSpLocation, 6).Value
-        ws.Protect(xOFFICIAL)
+        ws.Protect(SheetPassword)
         'Wind
         ws = xlSteel.Worksheets("WIND")
-        ws.Unprotect(xOFFICIAL)
+        ws.Unprotect(SheetPassword)
         errMsg = "Wind ULS3 Factor is INVALID"
         If Val(tb2L34.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ' Only two wind factors exist. They sit in consecutive rows, not at column offset 4.
@@ -173,10 +173,10 @@ Partial Friend Class MainForm
         ws.Range("WindUp").Value = wf.Range("WindUpSuper").Offset(WSpLocation, 2).Value
         ws.Range("WindUp").Offset(8, 0).Value = wf.Range("WindUpSuper").Offset(WSpLocation, 3).Value
         ws.Range("WindUp").Offset(16, 0).Value = wf.Range("WindUpSuper").Offset(WSpLocation, 4).Value
-        ws.Protect(xOFFICIAL)
+        ws.Protect(SheetPassword)
         'DSettlement
         ws = xlSteel.Worksheets("DSETT")
-        ws.Unprotect(xOFFICIAL)
+        ws.Unprotect(SheetPassword)
         errMsg = "Settlement SLS Factor is INVALID"
         If Val(tb2L41.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("DSLFactor").Value = tb2L41.Text
@@ -187,10 +187,10 @@ Partial Friend Class MainForm
         ws.Range("DSettN").Value = wf.Range("DSetNSuper").Offset(WSpLocation, 2).Value
         ws.Range("DSettN").Offset(8, 0).Value = wf.Range("DSetNSuper").Offset(WSpLocation, 3).Value
         ws.Range("DSettN").Offset(16, 0).Value = wf.Range("DSetNSuper").Offset(WSpLocation, 4).Value
-        ws.Protect(xOFFICIAL)
+        ws.Protect(SheetPassword)
         'Soil
         ws = xlSteel.Worksheets("SOIL")
-        ws.Unprotect(xOFFICIAL)
+        ws.Unprotect(SheetPassword)
         errMsg = "Soil Max ULS Factor is INVALID"
         If Val(tb2L52.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("SLFactors").Value = tb2L52.Text
@@ -209,10 +209,10 @@ Partial Friend Class MainForm
         ws.Range("SoilNoTemp").Value = wf.Range("SOILnotempSuper").Offset(WSpLocation, 2).Value
         ws.Range("SoilNoTemp").Offset(8, 0).Value = wf.Range("SOILnotempSuper").Offset(WSpLocation, 3).Value
         ws.Range("SoilNoTemp").Offset(16, 0).Value = wf.Range("SOILnotempSuper").Offset(WSpLocation, 4).Value
-        ws.Protect(xOFFICIAL)
+        ws.Protect(SheetPassword)
         'WS1
         ws = xlSteel.Worksheets("WS1")
-        ws.Unprotect(xOFFICIAL)
+        ws.Unprotect(SheetPassword)
         If cbL2.Checked Then
             ' The flag is written as the text "1" when checked and as an empty string
             ' otherwise.
@@ -220,14 +220,14 @@ Partial Friend Class MainForm
         Else
             ws.Range("IncludeSoil").Value = ""
         End If
-        ws.Protect(xOFFICIAL)
+        ws.Protect(SheetPassword)
         'DATA for Extra LS-P Locations and Forces
         If ob1Lb.Checked Then
             ' The extra location sheets are written only when ob1Lb is checked. Otherwise they
             ' keep the values from the last sync. These fields use IsNumeric rather than Val,
             ' so non-numeric text is flagged, while negatives are accepted.
             ws = xlSteel.Worksheets("SLS-P (2)")
-            ws.Unprotect(xOFFICIAL)
+            ws.Unprotect(SheetPassword)
             errMsg = "SLS Dead Loads Moment (Exterior) is INVALID"
             If Not IsNumeric(tb2L6a.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ' The exterior values go to rows 0 to 2 under ExtGirder. Axial values go to column
@@ -261,10 +261,10 @@ Partial Friend Class MainForm
             errMsg = "SLS Remaining Loads Axial (Interior) is INVALID"
             If Not IsNumeric(tb2L10b.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ws.Range("IntGirder").Offset(2, 4).Value = tb2L10b.Text
-            ws.Protect(xOFFICIAL)
+            ws.Protect(SheetPassword)
 
             ws = xlSteel.Worksheets("SLS-P (2)")
-            ws.Unprotect(xOFFICIAL)
+            ws.Unprotect(SheetPassword)
             ' These two boxes are checked only while enabled. A disabled box's text is still
             ' written.
             errMsg = "SLS-P (2) Location (Exterior) is INVALID"
@@ -273,10 +273,10 @@ Partial Friend Class MainForm
             errMsg = "SLS-P (2) Location (Interior) is INVALID"
             If tb2L18b.Enabled And Not IsNumeric(tb2L18b.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ws.Range("_tb2L18b").Value = tb2L18b.Text
-            ws.Protect(xOFFICIAL)
+            ws.Protect(SheetPassword)
 
             ws = xlSteel.Worksheets("ULS-P 1&2 (2)")
-            ws.Unprotect(xOFFICIAL)
+            ws.Unprotect(SheetPassword)
             errMsg = "ULS Dead Loads Moment (Exterior) is INVALID"
             If Not IsNumeric(tb2L11a.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ' Exterior rows are 0 to 2 for moments and 6 to 7 for axial. Interior rows are the
@@ -309,10 +309,10 @@ Partial Friend Class MainForm
             errMsg = "ULS Live Load Axial (Interior) is INVALID"
             If Not IsNumeric(tb2L15b.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ws.Range("ULSMandA").Offset(16, 0).Value = tb2L15b.Text
-            ws.Protect(xOFFICIAL)
+            ws.Protect(SheetPassword)
             'DATA for Extra V & M Locations and Forces
             ws = xlSteel.Worksheets("Vf Mf (2)")
-            ws.Unprotect(xOFFICIAL)
+            ws.Unprotect(SheetPassword)
             errMsg = "Dead Loads Shear (Exterior) is INVALID"
             If Not IsNumeric(tb3L6a.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ' The offsets are not in field order. Shears (dead, live, remaining) go to rows 0
@@ -378,10 +378,10 @@ Partial Friend Class MainForm
             errMsg = "Corresponding Remaining Loads Shear (Interior) is INVALID"
             If Not IsNumeric(tb3L13b.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ws.Range("IntGirderS").Offset(19, 0).Value = tb3L13b.Text
-            ws.Protect(xOFFICIAL)
+            ws.Protect(SheetPassword)
 
             ws = xlSteel.Worksheets("SHEAR (2)")
-            ws.Unprotect(xOFFICIAL)
+            ws.Unprotect(SheetPassword)
             errMsg = "FLS Live Load Shear (Exterior) is INVALID"
             If Not IsNumeric(tb3L16a.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ' Exterior goes to row 0 and interior to row 1.
@@ -389,7 +389,7 @@ Partial Friend Class MainForm
             errMsg = "FLS Live Load Shear (Interior) is INVALID"
             If Not IsNumeric(tb3L16b.Text) Then ErrAtAll = SynchL2Error(errMsg)
             ws.Range("FLSShear").Offset(1, 0).Value = tb3L16b.Text
-            ws.Protect(xOFFICIAL)
+            ws.Protect(SheetPassword)
         End If 'end test for ob1Lb.Checked
         'end test for errAtAll
         If ErrAtAll Then
@@ -406,7 +406,7 @@ Partial Friend Class MainForm
         SSTab1.Focus()
         ' Without this, the normal path would fall through into the error handler.
         Exit Sub
-DbError:
+ErrHandler:
         Select Case Err.Number
             ' This error code is reported as a missing model spreadsheet, and the procedure
             ' returns.

@@ -221,7 +221,7 @@ Partial Friend Class MainForm
 
     End Sub
 
-    Private Sub Form1_LocationChanged(sender As Object, e As EventArgs) Handles Me.LocationChanged
+    Private Sub MainForm_LocationChanged(sender As Object, e As EventArgs) Handles Me.LocationChanged
         ' Keeps MainLocation current on every move of the form.
         MainLocation = DesktopLocation
     End Sub
