@@ -64,7 +64,7 @@ Partial Friend Class MainForm
     End Sub
 
     Private Sub tb1D7_LostFocus(sender As Object, e As EventArgs) Handles tb1D7.LostFocus
-        If (Val(tb1D7.Text) * 1#) <= 0 Then
+        If Val(tb1D7.Text) <= 0 Then
             SynchD1Error("ADTT is INVALID")
         ElseIf Val(tb1D7.Text) <> 4000 Then
             cbD1b.Checked = True
@@ -72,7 +72,7 @@ Partial Friend Class MainForm
     End Sub
 
     Private Sub tb1D8_LostFocus(sender As Object, e As EventArgs) Handles tb1D8.LostFocus
-        If (Val(tb1D8.Text) * 1#) <= 0 Then SynchD1Error("y (years) is INVALID")
+        If Val(tb1D8.Text) <= 0 Then SynchD1Error("y (years) is INVALID")
     End Sub
 
     Private Sub cbProvideS_CheckedChanged(sender As Object, e As EventArgs) Handles cbProvideS.CheckedChanged
@@ -104,7 +104,7 @@ Partial Friend Class MainForm
     ''' Ix is entered in 10^6 units, as cmdSyncP2 scales it.
     ''' </summary>
     Private Sub cmdCopyEI_Click(sender As Object, e As EventArgs) Handles cmdCopyEI.Click
-        If Val(tb2aProp6.Text) * 1 <= 0 Then
+        If Val(tb2aProp6.Text) <= 0 Then
             MsgBox("Ix is INVALID", vbExclamation, "BRIDGsteel")
             Exit Sub
         End If

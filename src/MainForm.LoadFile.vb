@@ -131,7 +131,7 @@ EventError:
             Case 9
                 MsgBox("File Loaded is NOT a BRIDGframe File", vbExclamation, "BRIDGsteel")
             Case Else
-                errMsg = "Error Number " & CStr(Err.Number) & " " & Err.Description
+                errMsg = "Error Number " & Err.Number & " " & Err.Description
                 errMsg = errMsg & vbCr & "BRIDGsteel will now end"
                 MsgBox(errMsg, vbExclamation, "BRIDGsteel")
                 End

@@ -563,7 +563,6 @@ PROC_ERR:
         Cursor.Current = Cursors.Default
         Show()
         Enabled = True
-        Dim lError As Integer = Err.Number
         MsgBox("Error Number - LoadSteelData() " + CStr(Err.Number) + " " + Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "BRIDGsteel")
     End Sub
 

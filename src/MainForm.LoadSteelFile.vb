@@ -177,8 +177,8 @@ LoadSteelFile_ErrorHandler:
                                        ByVal e As DownloadProgressChangedEventArgs)
         Dim recdbyte, totbyte, pct As Double
         Dim pctCurrent As Integer
-        recdbyte = Double.Parse(e.BytesReceived.ToString())
-        totbyte = Double.Parse(e.TotalBytesToReceive.ToString())
+        recdbyte = e.BytesReceived
+        totbyte = e.TotalBytesToReceive
         pct = recdbyte / totbyte * 100
         ' Only a download with all its bytes (or with no length to compare) counts as received.
         If totbyte <= 0 Or recdbyte = totbyte Then MyBytes = e.BytesReceived
@@ -186,7 +186,7 @@ LoadSteelFile_ErrorHandler:
 
         ' A server that sends no length gives a total of -1, and so no percentage to show.
         If totbyte <= 0 Then Exit Sub
-        pctCurrent = Integer.Parse(Math.Truncate(pct).ToString())
+        pctCurrent = Math.Truncate(pct)
         ProgressBar1.Value = pctCurrent
 
     End Sub
@@ -227,7 +227,6 @@ LoadSteelFile_ErrorHandler:
         tbProject5.Text = wd.Range("PDate").Value
 
         DivSuper = wd.Range("DivSuper").Value
-        Dim DivSuperFactor As Single = 1 / (DivSuper)
         Dim NoSpans As Short = wd.Range("NmbrSpans").Value
 
         ws = xlBook.Worksheets("ws")
@@ -274,8 +273,6 @@ LoadSteelFile_ErrorHandler:
 LoadData_ErrorHandler:
         Cursor.Current = Cursors.Default
         Me.Show()
-        Dim MyErr As Integer
-        MyErr = Err.Number
         MsgBox("Error Number - LoadData() " & Err.Number & " " & Err.Description, _
                   vbExclamation, "BRIDGsteel")
 

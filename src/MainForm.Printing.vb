@@ -280,19 +280,14 @@ ErrHandler:
             If TypeOf tp Is TabPage Then
                 For Each ctl2 As Control In tp.Controls
                     If TypeOf ctl2 Is TextBox Then
-                        With ctl2
-                            AddHandler CType(ctl2, TextBox).Enter, AddressOf AutoSelectEnter
-                            AddHandler CType(ctl2, TextBox).Click, AddressOf AutoSelectClick
-                        End With
+                        AddHandler ctl2.Enter, AddressOf AutoSelectEnter
+                        AddHandler ctl2.Click, AddressOf AutoSelectClick
                     End If
                     If TypeOf ctl2 Is GroupBox Then
                         For Each ctl3 As Control In ctl2.Controls
                             If TypeOf ctl3 Is TextBox Then
-                                Dim CtlName As String = ctl3.Name
-                                With ctl3
-                                    AddHandler CType(ctl3, TextBox).Enter, AddressOf AutoSelectEnter
-                                    AddHandler CType(ctl3, TextBox).Click, AddressOf AutoSelectClick
-                                End With
+                                AddHandler ctl3.Enter, AddressOf AutoSelectEnter
+                                AddHandler ctl3.Click, AddressOf AutoSelectClick
                             End If
                         Next ctl3
                     End If

@@ -42,22 +42,22 @@ Partial Friend Class MainForm
 			ErrStr = "Compressive Resistance of Composite Section (Exterior) is INVALID"
 			' Val reads only the leading number, so "abc" gives 0 and is rejected, while "5x"
 			' gives 5 and passes. The value is written even when it is rejected.
-			If (Val(tb1D1a.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+			If Val(tb1D1a.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
 			ws.Range("Resistance1").Value = tb1D1a.Text
 			ErrStr = "Compressive Resistance of Composite Section (Interior) is INVALID"
-			If (Val(tb1D1b.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+			If Val(tb1D1b.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
 			ws.Range("Resistance2").Value = tb1D1b.Text
 			ErrStr = "Tension Resistance of Composite Section (Exterior) is INVALID"
-			If (Val(tb1D2a.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+			If Val(tb1D2a.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
 			ws.Range("Resistance3").Value = tb1D2a.Text
 			ErrStr = "Tension Resistance of Composite Section (Interior) is INVALID"
-			If (Val(tb1D2b.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+			If Val(tb1D2b.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
 			ws.Range("Resistance4").Value = tb1D2b.Text
 			ErrStr = "Unsupported Length is INVALID"
-			If (Val(tb1D5.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+			If Val(tb1D5.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
 			ws.Range("ULen").Value = tb1D5.Text
 			ErrStr = "w1 (cl 10.9.4.3) is INVALID"
-			If (Val(tb1D6.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+			If Val(tb1D6.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
 			ws.Range("doubleU1").Value = tb1D6.Text
 		Else
 			' Clearing stops values from an earlier run being left in the sheet.
@@ -84,14 +84,14 @@ Partial Friend Class MainForm
 			ws.Range("DetailCategory2").Value = ""
 		End If
 		ErrStr = "ADTT is INVALID"
-		If (Val(tb1D7.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+		If Val(tb1D7.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
 		ws.Range("ADTT").Value = tb1D7.Text
 		ErrStr = "y (years) is INVALID"
-		If (Val(tb1D8.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+		If Val(tb1D8.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
 		ws.Range("years").Value = tb1D8.Text
 		ErrStr = "CsubL must be a number < 1"
 		' Accepts values above 0 up to and including 1.
-		If (Val(tb1D9.Text) * 1#) <= 0 Or Val(tb1D9.Text) > 1 Then ErrFound = SynchD1Error(ErrStr)
+		If Val(tb1D9.Text) <= 0 Or Val(tb1D9.Text) > 1 Then ErrFound = SynchD1Error(ErrStr)
 		ws.Range("CsubL").Value = tb1D9.Text
 		ws.Protect("SHEET_PASSWORD")
 		
@@ -140,7 +140,7 @@ Partial Friend Class MainForm
 		
 		ErrStr = "SLS 2 Load Factor is INVALID"
 		' Zero is accepted here, unlike the other numeric inputs, which must be positive.
-		If (Val(tb1D10.Text) * 1#) < 0 Then ErrFound = SynchD1Error(ErrStr)
+		If Val(tb1D10.Text) < 0 Then ErrFound = SynchD1Error(ErrStr)
 		ws.Range("VibLF").Value = tb1D10.Text
 		ws.Protect("SHEET_PASSWORD")
 		
@@ -184,7 +184,7 @@ ExcelErrorHandler:
 				MsgBox(ErrStr, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "BRIDGsteel")
 				Exit Sub
 			Case Else
-				ErrMsg = "Error Number (cmdSyncD1) " & CStr(Err.Number) & " " & Err.Description
+				ErrMsg = "Error Number (cmdSyncD1) " & Err.Number & " " & Err.Description
 		End Select
 		ErrMsg = ErrMsg & vbCr & "BRIDGsteel will now End"
 		MsgBox(ErrMsg, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "BRIDGsteel")

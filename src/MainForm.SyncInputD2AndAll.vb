@@ -59,26 +59,26 @@ ErrHandler:
         ws = xlSteel.Worksheets("SHEAR")
         ws.Unprotect("SHEET_PASSWORD")
         ErrStr = "Stud Diameter is INVALID"
-        If (Val(tb2D1.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+        If Val(tb2D1.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
         ws.Range("ShearCon1").Value = tb2D1.Text
         ErrStr = "Stud Length is INVALID"
-        If (Val(tb2D2.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+        If Val(tb2D2.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
         ws.Range("ShearCon1").Offset(1, 0).Value = tb2D2.Text
         ErrStr = "Stud Tensile Strength is INVALID"
-        If (Val(tb2D3.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+        If Val(tb2D3.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
         ws.Range("ShearCon2").Value = tb2D3.Text
         ErrStr = "Studs per Row, Positive Moment Region is INVALID"
-        If (Val(tb2D4a.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+        If Val(tb2D4a.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
         ws.Range("NmbrStudsPos").Value = tb2D4a.Text
         ErrStr = "Studs per Row, Negative Moment Region is INVALID"
-        If (Val(tb2D4b.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+        If Val(tb2D4b.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
         ws.Range("NmbrStudsPos").Offset(1, 0).Value = tb2D4b.Text
         ws.Protect("SHEET_PASSWORD")
 
         ws = xlSteel.Worksheets("Mr CUST")
         ws.Unprotect("SHEET_PASSWORD")
         ErrStr = "Mr Reduction Factor is INVALID"
-        If (Val(tb2D6.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+        If Val(tb2D6.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
         ws.Range("MRRfactor").Value = tb2D6.Text
         ws.Protect("SHEET_PASSWORD")
 
@@ -86,7 +86,7 @@ ErrHandler:
         ws.Unprotect("SHEET_PASSWORD")
         If cbProvideS.Checked Then
             ErrStr = "Stud Spacing is INVALID"
-            If (Val(tbSpacingS.Text) * 1#) <= 0 Then ErrFound = SynchD1Error(ErrStr)
+            If Val(tbSpacingS.Text) <= 0 Then ErrFound = SynchD1Error(ErrStr)
             ws.Range("SpacingS").Value = tbSpacingS.Text
         Else
             ws.Range("SpacingS").Value = ""
@@ -117,7 +117,7 @@ ExcelErrorHandler:
                 MsgBox(ErrStr, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "BRIDGsteel")
                 Exit Sub
             Case Else
-                ErrMsg = "Error Number (cmdSyncD2) " & CStr(Err.Number) & " " & Err.Description
+                ErrMsg = "Error Number (cmdSyncD2) " & Err.Number & " " & Err.Description
         End Select
         ErrMsg = ErrMsg & vbCr & "BRIDGsteel will now End"
         MsgBox(ErrMsg, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "BRIDGsteel")

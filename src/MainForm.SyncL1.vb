@@ -38,24 +38,24 @@ Partial Friend Class MainForm
 		ErrorControl = "Load Factor During Construction - Dead - is INVALID"
 		' Val reads only the leading number, so text with no number gives 0 and passes this check.
 		' The raw text, not Val's result, is written to the cell.
-		If Val(tb1L1.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+		If Val(tb1L1.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 		' Column 2 next to MaxMoment holds the factors: row 0 girders, row 1 deck, row 2 dead.
 		' Columns 0 and 1 of the same rows get the analysis values below.
 		ws.Range("MaxMoment").Offset(2, 2).Value = tb1L1.Text
 
 		'''Live Load
 		ErrorControl = "Load Factor During Construction - Live - is INVALID"
-		If Val(tb1L2.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+		If Val(tb1L2.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 		ws.Range("UseLLF").Value = tb1L2.Text
 
 		'''Girder Forces
 		ErrorControl = "Load Factor During Construction - Girders - is INVALID"
-		If Val(tb1L3.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+		If Val(tb1L3.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 		ws.Range("MaxMoment").Offset(0, 2).Value = tb1L3.Text
 
 		'''Deck and Haunch Forces
 		ErrorControl = "Load Factor During Construction - Deck - is INVALID"
-		If Val(tb1L4.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+		If Val(tb1L4.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 		ws.Range("MaxMoment").Offset(1, 2).Value = tb1L4.Text
 
 		' Row offset into the analysis tables. For example, span 2, location 1 and DivSuper 10
@@ -203,15 +203,15 @@ Partial Friend Class MainForm
 				wd.Range("MaxDL").Value = "1"
 
 				ErrorControl = "Completed Stucture Dead Load Case 1 Max Factor is INVALID"
-				If Val(tb1LD1a.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LD1a.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(0, 3).Value = tb1LD1a.Text
 
 				ErrorControl = "Completed Stucture Dead Load Case 2 Max Factor is INVALID"
-				If Val(tb1LD2a.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LD2a.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(1, 3).Value = tb1LD2a.Text
 
 				ErrorControl = "Completed Stucture Dead Load Case 3 Max Factor is INVALID"
-				If Val(tb1LD3a.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LD3a.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(2, 3).Value = tb1LD3a.Text
 
 				' The minimum factor cells are blanked, so only the selected max or min set
@@ -228,15 +228,15 @@ Partial Friend Class MainForm
 				ws.Range("DSmom").Offset(2, 3).Value = ""
 
 				ErrorControl = "Completed Stucture Dead Load Case 1 Min Factor is INVALID"
-				If Val(tb1LD1b.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LD1b.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(17, 2).Value = tb1LD1b.Text
 
 				ErrorControl = "Completed Stucture Dead Load Case 2 Min Factor is INVALID"
-				If Val(tb1LD2b.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LD2b.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(18, 2).Value = tb1LD2b.Text
 
 				ErrorControl = "Completed Stucture Dead Load Case 3 Min Factor is INVALID"
-				If Val(tb1LD3b.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LD3b.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(19, 2).Value = tb1LD3b.Text
 			Else
 				MsgBox("Max/Min not selected for Dead Loads", MsgBoxStyle.Information, "BRIDGsteel")
@@ -250,26 +250,26 @@ Partial Friend Class MainForm
 				wd.Range("MaxSIDL").Value = "1"
 
 				ErrorControl = "Completed Stucture Uniform Superimposed Dead Load Case 1 Max Factor is INVALID"
-				If Val(tb1LU1a.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LU1a.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(5, 3).Value = tb1LU1a.Text
 
 				ErrorControl = "Completed Stucture Uniform Superimposed Dead Load Case 2 Max Factor is INVALID"
-				If Val(tb1LU2a.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LU2a.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(6, 3).Value = tb1LU2a.Text
 
 				ErrorControl = "Completed Stucture Uniform Superimposed Dead Load Case 3 Max Factor is INVALID"
-				If Val(tb1LU3a.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LU3a.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(7, 3).Value = tb1LU3a.Text
 
 				ErrorControl = "Completed Stucture Uniform Superimposed Dead Load Case 4 Max Factor is INVALID"
-				If Val(tb1LU4a.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LU4a.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(8, 3).Value = tb1LU4a.Text
 
 				' The wingwall factor is written only when wingwalls are checked. Otherwise its
 				' cell is cleared so an earlier value does not carry over.
 				If cbWingwall.Checked = True Then
 					ErrorControl = "Wingwall Forces Max Factor is INVALID"
-					If Val(tb1LU5a.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+					If Val(tb1LU5a.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 					ws.Range("DSmom").Offset(9, 3).Value = tb1LU5a.Text
 				Else
 					ws.Range("DSmom").Offset(9, 3).Value = ""
@@ -291,24 +291,24 @@ Partial Friend Class MainForm
 				ws.Range("DSmom").Offset(9, 3).Value = ""
 
 				ErrorControl = "Completed Stucture Uniform Superimposed Dead Load Case 1 Min Factor is INVALID"
-				If Val(tb1LU1b.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LU1b.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(22, 2).Value = tb1LU1b.Text
 
 				ErrorControl = "Completed Stucture Uniform Superimposed Dead Load Case 2 Min Factor is INVALID"
-				If Val(tb1LU2b.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LU2b.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(23, 2).Value = tb1LU2b.Text
 
 				ErrorControl = "Completed Stucture Uniform Superimposed Dead Load Case 3 Min Factor is INVALID"
-				If Val(tb1LU3b.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LU3b.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(24, 2).Value = tb1LU3b.Text
 
 				ErrorControl = "Completed Stucture Uniform Superimposed Dead Load Case 4 Min Factor is INVALID"
-				If Val(tb1LU4b.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+				If Val(tb1LU4b.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 				ws.Range("DSmom").Offset(25, 2).Value = tb1LU4b.Text
 
 				If cbWingwall.Checked = True Then
 					ErrorControl = "Wingwall Forces Min Factor is INVALID"
-					If Val(tb1LU5b.Text) * 1 < 0 Then StopRoutine = SynchL1Error(ErrorControl)
+					If Val(tb1LU5b.Text) < 0 Then StopRoutine = SynchL1Error(ErrorControl)
 					ws.Range("DSmom").Offset(26, 2).Value = tb1LU5b.Text
 				Else
 					ws.Range("DSmom").Offset(26, 2).Value = ""

@@ -31,16 +31,16 @@ Partial Friend Class MainForm
         ' Val reads only a leading number, so non-numeric text reads as 0 and passes this
         ' check. Only negative factors are flagged. The check does not stop the write below:
         ' the raw text is stored either way.
-        If Val(tb2L11.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L11.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("LiveLFactors").Value = tb2L11.Text
         errMsg = "Live ULS1 Factor is INVALID"
-        If Val(tb2L12.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L12.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("LiveLFactors").Offset(0, 4).Value = tb2L12.Text
         errMsg = "Live ULS2 Factor is INVALID"
-        If Val(tb2L13.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L13.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("LiveLFactors").Offset(1, 4).Value = tb2L13.Text
         errMsg = "Live ULS3 Factor is INVALID"
-        If Val(tb2L14.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L14.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("LiveLFactors").Offset(2, 4).Value = tb2L14.Text
         wf = xlBook.Worksheets("LIVE")
         ' Positive design reads columns 2 and 5, negative design reads columns 9 and 12. If
@@ -109,16 +109,16 @@ Partial Friend Class MainForm
         errMsg = "'K' SLS Factor is INVALID"
         ' Same rule as the live factors: only negatives are flagged, and the text is written
         ' regardless.
-        If Val(tb2L21.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L21.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("KLFactors").Value = tb2L21.Text
         errMsg = "'K' ULS2 Factor is INVALID"
-        If Val(tb2L23.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L23.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("KLFactors").Offset(0, 4).Value = tb2L23.Text
         errMsg = "'K' ULS3 Factor is INVALID"
-        If Val(tb2L24.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L24.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("KLFactors").Offset(1, 4).Value = tb2L24.Text
         errMsg = "'K' ULS4 Factor is INVALID"
-        If Val(tb2L25.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L25.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("KLFactors").Offset(2, 4).Value = tb2L25.Text
         wf = xlBook.Worksheets("TEMPE&C")
         ws.Range("ThExp").Value = wf.Range("TECmaxSuper").Offset(WSpLocation, 2).Value
@@ -160,11 +160,11 @@ Partial Friend Class MainForm
         ws = xlSteel.Worksheets("WIND")
         ws.Unprotect(SheetPassword)
         errMsg = "Wind ULS3 Factor is INVALID"
-        If Val(tb2L34.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L34.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ' Only two wind factors exist. They sit in consecutive rows, not at column offset 4.
         ws.Range("WLFactors").Value = tb2L34.Text
         errMsg = "Wind ULS4 Factor is INVALID"
-        If Val(tb2L35.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L35.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("WLFactors").Offset(1, 0).Value = tb2L35.Text
         wf = xlBook.Worksheets("WIND")
         ws.Range("WindDn").Value = wf.Range("WindSuper").Offset(WSpLocation, 2).Value
@@ -178,7 +178,7 @@ Partial Friend Class MainForm
         ws = xlSteel.Worksheets("DSETT")
         ws.Unprotect(SheetPassword)
         errMsg = "Settlement SLS Factor is INVALID"
-        If Val(tb2L41.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L41.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("DSLFactor").Value = tb2L41.Text
         wf = xlBook.Worksheets("DSETT")
         ws.Range("DSettP").Value = wf.Range("DSetPSuper").Offset(WSpLocation, 2).Value
@@ -192,10 +192,10 @@ Partial Friend Class MainForm
         ws = xlSteel.Worksheets("SOIL")
         ws.Unprotect(SheetPassword)
         errMsg = "Soil Max ULS Factor is INVALID"
-        If Val(tb2L52.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L52.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ws.Range("SLFactors").Value = tb2L52.Text
         errMsg = "Soil Min ULS Factor is INVALID"
-        If Val(tb2L53.Text) * 1 < 0 Then ErrAtAll = SynchL2Error(errMsg)
+        If Val(tb2L53.Text) < 0 Then ErrAtAll = SynchL2Error(errMsg)
         ' The minimum factor sits three rows below the maximum.
         ws.Range("SLFactors").Offset(3, 0).Value = tb2L53.Text
         wf = xlBook.Worksheets("SOIL")

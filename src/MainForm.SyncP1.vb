@@ -24,47 +24,47 @@ Partial Friend Class MainForm
         EM = "Steel Resistance Factor is INVALID"
         ' Val reads only the leading number, so blank or non-numeric text gives 0 and fails, and
         ' "2.5ksi" passes as 2.5. The text is written to the sheet whether or not it passes.
-        If (Val(tbProp1.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp1.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("Prop1").Value = tbProp1.Text
         '2 Concrete Resistance Factor
         EM = "Concrete Resistance Factor is INVALID"
-        If (Val(tbProp2.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp2.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("Prop2").Value = tbProp2.Text
         '3 rebar Resistance Factor
         EM = "Rebar Resistance Factor is INVALID"
-        If (Val(tbProp3.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp3.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("Prop3").Value = tbProp3.Text
         '4 Stud Resistance Factor
         EM = "Shear Stud Resistance Factor is INVALID"
-        If (Val(tbProp4.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp4.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("Prop4").Value = tbProp4.Text
         '5 SpanModE, Young's modulus for steel elements
         EM = "Young's Modulus of Steel Girder is INVALID"
-        If (Val(tbProp5.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp5.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("SpanE").Value = tbProp5.Text
         '6 shear modulus
         EM = "Shear Modulus of Steel Girder is INVALID"
-        If (Val(tbProp6.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp6.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("Prop6").Value = tbProp6.Text
         '7 steel yield strength
         EM = "Yield Strength of Steel is INVALID"
-        If (Val(tbProp7.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp7.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("Prop7").Value = tbProp7.Text
         '8 Deck modulus
         EM = "Young's Modulus of Concrete Deck is INVALID"
-        If (Val(tbProp8.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp8.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("YMS").Value = tbProp8.Text
         '9 concrete strength
         EM = "Deck Concrete Strength is INVALID"
-        If (Val(tbProp9.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp9.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("ClassCD").Value = tbProp9.Text
         EM = "Deck Concrete Density is INVALID"
-        If (Val(tbProp9b.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp9b.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ' Density goes in the cell directly below the concrete strength cell.
         ws.Range("ClassCD").Offset(1, 0).Value = tbProp9b.Text
         '10 rebar yield strength
         EM = "Yield Strength of Deck Rebar is INVALID"
-        If (Val(tbProp10.Text) * 1#) <= 0 Then ERP1 = SynchP1Error(EM)
+        If Val(tbProp10.Text) <= 0 Then ERP1 = SynchP1Error(EM)
         ws.Range("Prop10").Value = tbProp10.Text
 
         ws.Protect(Password:="SHEET_PASSWORD")

@@ -46,68 +46,68 @@ Partial Friend Class MainForm
             ' Val returns 0 for non-numeric text, so blank or text entries fail this check. A
             ' failed check only sets ErrStatus; the value is still written and processing
             ' continues.
-            If Val(tb2aProp1.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp1.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2aP1").Value = tb2aProp1.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Flanges Width is INVALID"
-            If Val(tb2aProp2.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp2.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2aP2").Value = tb2aProp2.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Flanges Thickness is INVALID"
-            If Val(tb2aProp3.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp3.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2aP3").Value = tb2aProp3.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Web Thickness is INVALID"
-            If Val(tb2aProp4.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp4.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2aP4").Value = tb2aProp4.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Ag is INVALID"
-            If Val(tb2aProp5.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp5.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2aP5").Value = tb2aProp5.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Ix is INVALID"
-            If Val(tb2aProp6.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp6.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ' Ix and Iy are entered scaled down by 10^6. For example, an entry of 250 writes
             ' 250,000,000 to the cell.
             ws.Range("P2aP6").Value = Val(tb2aProp6.Text) * 1000000
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Iy is INVALID"
-            If Val(tb2aProp7.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp7.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2aP7").Value = Val(tb2aProp7.Text) * 1000000
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Cw is INVALID"
-            If Val(tb2aProp9.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp9.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ' Cw is scaled by 10^9. For example, 1.5 becomes 1,500,000,000.
             ws.Range("P2aP9").Value = Val(tb2aProp9.Text) * 1000000000.0#
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "J is INVALID"
-            If Val(tb2aProp10.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2aProp10.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ' J is scaled by 10^3. For example, 2.4 becomes 2,400.
             ws.Range("P2aP10").Value = Val(tb2aProp10.Text) * 1000.0#
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Section Modulus is INVALID"
-            If Val(tb2cProp1.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2cProp1.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2cP1").Value = tb2cProp1.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Plastic Section Modulus is INVALID"
-            If Val(tb2cProp3.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2cProp3.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2cP3").Value = tb2cProp3.Text
 
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Mmax, max. abs. factored moment Must Be >= 0"
             ' Mmax may be zero, unlike the geometric properties, which must be positive.
-            If Val(tb2Prop2.Text) * 1 < 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2Prop2.Text) < 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2aN1").Value = tb2Prop2.Text
             '<<<WS1>>>
             'Error Checking Section
@@ -165,38 +165,38 @@ Partial Friend Class MainForm
             'Error Checking Section
             MsgString = "Web Height is INVALID"
             ' Same checks as Input mode, but against the built-up plate dimensions.
-            If Val(tb2bProp1.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2bProp1.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2bP1").Value = tb2bProp1.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Web Thickness is INVALID"
-            If Val(tb2bProp2.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2bProp2.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2bP2").Value = tb2bProp2.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Top Flange Width is INVALID"
-            If Val(tb2bProp3.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2bProp3.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2bP3").Value = tb2bProp3.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Top Flange Thickness is INVALID"
-            If Val(tb2bProp4.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2bProp4.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2bP4").Value = tb2bProp4.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Bottom Flange Width is INVALID"
-            If Val(tb2bProp5.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2bProp5.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2bP5").Value = tb2bProp5.Text
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Bottom Flange Thickness is INVALID"
-            If Val(tb2bProp6.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2bProp6.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2bP6").Value = tb2bProp6.Text
 
             '<<<WS1>>>
             'Error Checking Section
             MsgString = "Mmax, max. abs. factored moments Must Be >= 0"
-            If Val(tb2Prop2.Text) * 1 < 0 Then ErrStatus = SynchP2Error(MsgString)
+            If Val(tb2Prop2.Text) < 0 Then ErrStatus = SynchP2Error(MsgString)
             ws.Range("P2bN1").Value = tb2Prop2.Text
             '<<<WS1>>>
             'Error Checking Section
@@ -224,7 +224,7 @@ Partial Friend Class MainForm
         'Error Checking Section
         MsgString = "Unsupported Length of Girder is INVALID"
         ' The unsupported length is checked and written in both modes.
-        If Val(tb2Prop1.Text) * 1 <= 0 Then ErrStatus = SynchP2Error(MsgString)
+        If Val(tb2Prop1.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
         ws.Range("P2P1").Value = tb2Prop1.Text
 
         ' For class 1 or 2, Dialog3 asks for elastic or plastic analysis. A result of 1 means the

@@ -58,19 +58,19 @@ Partial Friend Class MainForm
 
         ' Val reads only the leading number, so "abc" gives 0 and fails while "12x" passes as 12.
         ' A failed check only warns and sets EMOps; the raw text is still written.
-        If Val(tb3Prop1.Text) * 1 <= 0 Then
+        If Val(tb3Prop1.Text) <= 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3P1pos").Value = tb3Prop1.Text
 
         EM = "Effective Deck Width B Enterior is INVALID"
-        If Val(tb3Prop2.Text) * 1 <= 0 Then
+        If Val(tb3Prop2.Text) <= 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3P2pos").Value = tb3Prop2.Text
 
         EM = "Height of Haunch is Invalid"
-        If (Val(tb3Prop3.Text) * 1) < 0 Then
+        If Val(tb3Prop3.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ' Zero haunch is accepted, unlike the widths. The cell gets the value divided by 10, e.g.
@@ -80,73 +80,73 @@ Partial Friend Class MainForm
         EM = "Deck Top Avg. Area/Bar Exterior is INVALID"
         ' IsNumeric rejects empty or non-numeric text, which Val alone would read as 0 and accept,
         ' since only negatives fail here.
-        If Not IsNumeric(tb3PropE1.Text) Or (1 * Val(tb3PropE1.Text)) < 0 Then
+        If Not IsNumeric(tb3PropE1.Text) Or Val(tb3PropE1.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3E1").Value = tb3PropE1.Text
 
         EM = "Deck Top Rebar Spacing Exterior is INVALID"
-        If Not IsNumeric(tb3PropE2.Text) Or (1 * Val(tb3PropE2.Text)) < 0 Then
+        If Not IsNumeric(tb3PropE2.Text) Or Val(tb3PropE2.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3E2").Value = tb3PropE2.Text
 
         EM = "Deck Top to Rebar Centers Exterior is INVALID"
-        If Not IsNumeric(tb3PropE3.Text) Or (1 * Val(tb3PropE3.Text)) < 0 Then
+        If Not IsNumeric(tb3PropE3.Text) Or Val(tb3PropE3.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3E3").Value = tb3PropE3.Text
 
         EM = "Deck Bottom Avg. Area/Bar Exterior is INVALID"
-        If Not IsNumeric(tb3PropE4.Text) Or (1 * Val(tb3PropE4.Text)) < 0 Then
+        If Not IsNumeric(tb3PropE4.Text) Or Val(tb3PropE4.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3E4").Value = tb3PropE4.Text
 
         EM = "Deck Bottom Rebar Spacing Exterior is INVALID"
-        If Not IsNumeric(tb3PropE5.Text) Or (1 * Val(tb3PropE5.Text)) < 0 Then
+        If Not IsNumeric(tb3PropE5.Text) Or Val(tb3PropE5.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3E5").Value = tb3PropE5.Text
 
         EM = "Deck Bottom to Rebar Centers Exterior is INVALID"
-        If Not IsNumeric(tb3PropE6.Text) Or (1 * Val(tb3PropE6.Text)) < 0 Then
+        If Not IsNumeric(tb3PropE6.Text) Or Val(tb3PropE6.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3E6").Value = tb3PropE6.Text
 
         EM = "Deck Top Avg. Area/Bar Interior is INVALID"
-        If Not IsNumeric(tb3PropI1.Text) Or (1 * Val(tb3PropI1.Text)) < 0 Then
+        If Not IsNumeric(tb3PropI1.Text) Or Val(tb3PropI1.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3I1").Value = tb3PropI1.Text
 
         EM = "Deck Top Rebar Spacing Interior is INVALID"
-        If Not IsNumeric(tb3PropI2.Text) Or (1 * Val(tb3PropI2.Text)) < 0 Then
+        If Not IsNumeric(tb3PropI2.Text) Or Val(tb3PropI2.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3I2").Value = tb3PropI2.Text
 
         EM = "Deck Top to Rebar Centers Interior is INVALID"
-        If Not IsNumeric(tb3PropI3.Text) Or (1 * Val(tb3PropI3.Text)) < 0 Then
+        If Not IsNumeric(tb3PropI3.Text) Or Val(tb3PropI3.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3I3").Value = tb3PropI3.Text
 
         EM = "Deck Bottom Avg. Area/Bar Interior is INVALID"
-        If Not IsNumeric(tb3PropI4.Text) Or (1 * Val(tb3PropI4.Text)) < 0 Then
+        If Not IsNumeric(tb3PropI4.Text) Or Val(tb3PropI4.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3I4").Value = tb3PropI4.Text
 
         EM = "Deck Bottom Rebar Spacing Interior is INVALID"
-        If Not IsNumeric(tb3PropI5.Text) Or (1 * Val(tb3PropI5.Text)) < 0 Then
+        If Not IsNumeric(tb3PropI5.Text) Or Val(tb3PropI5.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3I5").Value = tb3PropI5.Text
 
         EM = "Deck Bottom to Rebar Centers Interior is INVALID"
-        If Not IsNumeric(tb3PropI6.Text) Or (1 * Val(tb3PropI6.Text)) < 0 Then
+        If Not IsNumeric(tb3PropI6.Text) Or Val(tb3PropI6.Text) < 0 Then
             EMOps = SynchP3Error(EM)
         End If
         ws.Range("P3I6").Value = tb3PropI6.Text

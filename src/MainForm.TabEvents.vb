@@ -9,7 +9,6 @@ Partial Friend Class MainForm
     '*****************LostFocus - ALL Tabs that require updating****************************
     Private Sub SSTab1_LostFocus(sender As Object, e As EventArgs) Handles SSTab1.LostFocus
 
-        Dim Reload As Boolean = False
         Dim Resync As Boolean = False
         ' While Loading is True the whole routine is skipped, so nothing is flagged and the print
         ' state is left as it was.
@@ -303,9 +302,6 @@ Partial Friend Class MainForm
         Exit Sub
 
 debug:
-        Dim Bug As Integer
-        Bug = Err.Number
-
         Dim Probmsg As String
         Probmsg = "Error Number (obDesign_CheckedChanged) " & Err.Number & " " & Err.Description
         MsgBox(Probmsg, vbExclamation, "BRIDGsteel")
