@@ -499,7 +499,7 @@ Partial Friend Class MainForm
 
         Call ShowHideSheets()
 
-        s = "Click Yes to Force Synchronization (recommended)" + Chr(13)
+        s = "Click Yes to Force Synchronization (recommended)" + vbCr
         s = s + "Click No to Disable Forced Synchronization (advanced)"
         ' Yes enables every per-tab Sync button and disables printing until all tabs are
         ' synchronised. No, or closing the box, takes the Else branch: statuses are cleared and

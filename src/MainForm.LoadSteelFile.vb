@@ -28,7 +28,7 @@ Partial Class MainForm
                 lbSteelPath.Text = SteelPath
 
                 Myresp = MsgBox("Click OK to Download Example Workbook (BRIDGsteel Example v" & ModelVersion & ".zip)", vbOKCancel, "BRIDGsteel")
-                If Myresp = 1 Then
+                If Myresp = vbOK Then
                     GetExampleFile()
                     Exit Sub
                 End If
@@ -98,7 +98,7 @@ Partial Class MainForm
                     MyMsg = "Model is Obsolete - Version " & ModelVersion & " Is Required"
                     MyMsg = MyMsg & vbCr & "Click OK to Download"
                     Myresp = MsgBox(MyMsg, vbOKCancel, "BRIDGsteel")
-                    If Myresp = 1 Then
+                    If Myresp = vbOK Then
                         GetExampleFile()
                     End If
                     lbSteelFilename.Text = "Not Loaded"
@@ -141,7 +141,7 @@ LoadSteelFile_ErrorHandler:
         Dim theClient As WebClient = New WebClient()
         If File.Exists(SteelPath & "/BRIDGsteel Example v" & ModelVersion & ".zip") Then
             Myresp = MsgBox("Click OK to Delete Existing Copy of BRIDGsteel Example v" & ModelVersion & ".zip", vbOKCancel, "BRIDGsteel")
-            If Myresp = 1 Then
+            If Myresp = vbOK Then
                 Try
                     File.Delete(SteelPath & "/BRIDGsteel Example v" & ModelVersion & ".zip")
                 Catch ex As IOException

@@ -37,9 +37,9 @@ Partial Friend Class MainForm
         ws.Range("A10").Value = MyTitle1
         ws.Range("A11").Value = MyTitle2
 
-        ' &12 and &10 are Excel header font-size codes, Chr(10) breaks the line, and &D prints the
+        ' &12 and &10 are Excel header font-size codes, vbLf breaks the line, and &D prints the
         ' date.
-        Dim LHeader As String = "&12Northwind Structural Co." + "&10" + Chr(10) + MyProject + Chr(10)
+        Dim LHeader As String = "&12Northwind Structural Co." + "&10" + vbLf + MyProject + vbLf
         ' Only "Y" or "R" counts as licensed.
         If Valid = "Y" Or Valid = "R" Then
             LHeader = LHeader + "Printed on &D     Licensed (" & ExpDate & ")"
@@ -50,7 +50,7 @@ Partial Friend Class MainForm
         With xlSteel.ActiveSheet.PageSetup
             .PrintArea = "A1:J45"
             .CenterHeader = LHeader
-            .LeftFooter = "&F" + Chr(13) + lbPath.Text
+            .LeftFooter = "&F" + vbCr + lbPath.Text
             .RightFooter = ""
             .RightMargin = ExcelGlobal_definst.Application.InchesToPoints(0.5)
             .TopMargin = ExcelGlobal_definst.Application.InchesToPoints(1.25)
@@ -126,7 +126,7 @@ Partial Friend Class MainForm
         T3 = tbProject3.Text
         T4 = tbProject4.Text
 
-        LHeader = "&12Northwind Structural Co." & "&10" & Chr(10) & MyProject + Chr(10)
+        LHeader = "&12Northwind Structural Co." & "&10" & vbLf & MyProject + vbLf
         If Valid = "Y" Or Valid = "R" Then
             WWW = "Licensed (" & ExpDate & ")"
         Else
@@ -138,9 +138,9 @@ Partial Friend Class MainForm
 
         With ws.PageSetup
             .PrintArea = MyPrintArea
-            .LeftHeader = T2 + Chr(10) + T4 + Chr(10) + T3
-            .CenterHeader = Chr(10) + T0 + Chr(10) + T1
-            .RightHeader = "Northwind Structural Co." + Chr(10) + "555-010-0199" + Chr(10) + WWW
+            .LeftHeader = T2 + vbLf + T4 + vbLf + T3
+            .CenterHeader = vbLf + T0 + vbLf + T1
+            .RightHeader = "Northwind Structural Co." + vbLf + "555-010-0199" + vbLf + WWW
             .LeftFooter = "&08 &F"
             .CenterFooter = "&10" + Sheet
             .RightFooter = "&10Page &P of &N"
@@ -177,24 +177,24 @@ Partial Friend Class MainForm
 ErrHandler:
         Select Case Err.Number
             Case 440
-                MsgBox("User Cancelled Anaysis Macro", 48, "BRIDGsteel")
+                MsgBox("User Cancelled Anaysis Macro", vbExclamation, "BRIDGsteel")
             Case 1004
-                MsgBox("User Cancelled Output Macro", 48, "BRIDGsteel")
+                MsgBox("User Cancelled Output Macro", vbExclamation, "BRIDGsteel")
             Case Else
-                MsgBox("Error Number " & Err.Number & " " & Err.Description, 48, "BRIDGsteel")
+                MsgBox("Error Number " & Err.Number & " " & Err.Description, vbExclamation, "BRIDGsteel")
         End Select
         Exit Sub
 
     End Sub
 
     ''' <summary>
-    ''' Style 1 shows OK and Cancel, and only OK (1) saves the path to settings.
+    ''' The box shows OK and Cancel, and only OK saves the path to settings.
     ''' </summary>
     Private Sub cmdPath_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdPath.Click
         Dim msgtext As String = "Press OK to Change Default Path to:"
-        msgtext = msgtext & Chr(13) & lbPath.Text
-        Dim Reply As Short = MsgBox(msgtext, 1, "BRIDGsteel")
-        If Reply = 1 Then
+        msgtext = msgtext & vbCr & lbPath.Text
+        Dim Reply As Short = MsgBox(msgtext, vbOKCancel, "BRIDGsteel")
+        If Reply = vbOK Then
             FilePath = lbPath.Text
             My.Settings.BRIDGframePath = FilePath
             My.Settings.Save()
@@ -202,9 +202,9 @@ ErrHandler:
     End Sub
     Private Sub cmdSteelPath_Click(sender As Object, e As EventArgs) Handles cmdSteelPath.Click
         Dim msgtext As String = "Press OK to Change Default Path to:"
-        msgtext = msgtext & Chr(13) & lbSteelPath.Text
-        Dim Reply As Short = MsgBox(msgtext, 1, "BRIDGsteel")
-        If Reply = 1 Then
+        msgtext = msgtext & vbCr & lbSteelPath.Text
+        Dim Reply As Short = MsgBox(msgtext, vbOKCancel, "BRIDGsteel")
+        If Reply = vbOK Then
             SteelPath = lbSteelPath.Text
             My.Settings.MySteelPath = SteelPath
             My.Settings.Save()
@@ -221,7 +221,7 @@ ErrHandler:
             Return True
         Else
             IsExcel = False
-            MsgBox("Model Speadsheet NOT Found", 48, "BRIDGsteel")
+            MsgBox("Model Speadsheet NOT Found", vbExclamation, "BRIDGsteel")
             Exit Function
         End If
 
@@ -234,13 +234,13 @@ ErrHandler:
             ' error text.
             Case -2147417848
             Case Else
-                MsgBox("Error Number (cmdSyncI) " & Err.Number & " " & Err.Description, 48, "BRIDGsteel")
+                MsgBox("Error Number (cmdSyncI) " & Err.Number & " " & Err.Description, vbExclamation, "BRIDGsteel")
                 IsExcel = False
                 Exit Function
         End Select
 
 
-        MsgBox("Model Speadsheet NOT Found", 48, "BRIDGsteel")
+        MsgBox("Model Speadsheet NOT Found", vbExclamation, "BRIDGsteel")
         IsExcel = False
         Exit Function
 
@@ -250,9 +250,9 @@ ErrHandler:
 
         Dim TextOut As String
 
-        TextOut = "Northwind Structural Co." & Chr(13)
-        TextOut = TextOut & "Computer ID: " & SerialNum & Chr(13)
-        TextOut = TextOut & "Expiry Date: " & ExpDate & Chr(13)
+        TextOut = "Northwind Structural Co." & vbCr
+        TextOut = TextOut & "Computer ID: " & SerialNum & vbCr
+        TextOut = TextOut & "Expiry Date: " & ExpDate & vbCr
         TextOut = TextOut & "License Status: " & RegStatus
 
         Label7.Text = TextOut

@@ -227,11 +227,11 @@ Partial Friend Class MainForm
         If Val(tb2Prop1.Text) <= 0 Then ErrStatus = SynchP2Error(MsgString)
         ws.Range("P2P1").Value = tb2Prop1.Text
 
-        ' For class 1 or 2, Dialog3 asks for elastic or plastic analysis. A result of 1 means the
-        ' dialog was accepted.
+        ' For class 1 or 2, Dialog3 asks for elastic or plastic analysis. A result of OK means
+        ' the dialog was accepted.
         If ws.Range("SectionClass").Value <= 2 Then
             dlg = Dialog3.ShowDialog()
-            If dlg = 1 Then
+            If dlg = DialogResult.OK Then
                 ' Plastic keeps the computed class in the cell to the right. Elastic writes class
                 ' 3 there and sets the flag one row below to 1.
                 If SectionClass = "Plastic" Then
@@ -252,7 +252,7 @@ Partial Friend Class MainForm
                     Dialog3.rbPlastic.Checked = True
                 End If
                 dlg = Dialog3.ShowDialog()
-                If dlg = 1 Then
+                If dlg = DialogResult.OK Then
                     If SectionClass = "Plastic" Then
                         ws.Range("SectionClass").Offset(0, 1).Value = ws.Range("SectionClass").Value
                         ws.Range("SectionClass").Offset(1, 1).Value = ""
@@ -295,7 +295,7 @@ ErrHandler:
             ' End stops the whole application at once, without running the rest of this handler.
             Case Else
                 ErrMsg = "Error Number (cmdSyncP2) " & Err.Number & " " & Err.Description
-                ErrMsg = ErrMsg & Chr(13) & "BRIDGsteel will now End"
+                ErrMsg = ErrMsg & vbCr & "BRIDGsteel will now End"
                 MsgBox(ErrMsg, vbOKOnly + vbExclamation, "BRIDGsteel")
                 End
         End Select

@@ -20,9 +20,8 @@ Partial Friend Class MainForm
                                " Worksheet"
             EM = EM & vbCr & "Click OK to Fix, Click Cancel to Continue"
             Dim V As Short = MsgBox(EM, MsgBoxStyle.OkCancel, "BRIDGsteel")
-            ' MsgBox returns 1 for OK, so True means the user chose to fix the error and False
-            ' means continue.
-            If V = 1 Then
+            ' True means the user chose OK to fix the error, and False means continue.
+            If V = vbOK Then
                 Return True
             Else
                 Return False
